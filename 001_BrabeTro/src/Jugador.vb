@@ -13,7 +13,7 @@ Friend Class Jugador
 	
     Private Sub Jugador_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Try
-            Image2.Image = Image.FromFile(Application.StartupPath & "\ma_smile 002.ico")
+            Image2.Image = Image.FromFile((Application.StartupPath & "\ma_smile 002.ico").Replace("\", IO.Path.DirectorySeparatorChar))
             WebPropaganda.Navigate("http://www.publicidad.example/propaganda2.htm")
 
             Operacion.SubAbrirTablaBD("SELECT * FROM Jugador")

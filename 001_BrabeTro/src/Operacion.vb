@@ -195,9 +195,9 @@ Module Operacion
             RenraNex.TexEstado.Text = LeyendaVentanaCentral
             With frmMensaje
                 Select Case Tipo
-                    Case EC : .Imagen.BackgroundImage = Image.FromFile(Application.StartupPath & "\2.ico")
-                    Case EI : .Imagen.BackgroundImage = Image.FromFile(Application.StartupPath & "\APPS Info.ico")
-                    Case EE : .Imagen.BackgroundImage = Image.FromFile(Application.StartupPath & "\warning.ico")
+                    Case EC : .Imagen.BackgroundImage = Image.FromFile((Application.StartupPath & "\2.ico").Replace("\", IO.Path.DirectorySeparatorChar))
+                    Case EI : .Imagen.BackgroundImage = Image.FromFile((Application.StartupPath & "\APPS Info.ico").Replace("\", IO.Path.DirectorySeparatorChar))
+                    Case EE : .Imagen.BackgroundImage = Image.FromFile((Application.StartupPath & "\warning.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                 End Select
 
                 .EtqMensaje.Text = Mensaje

@@ -48,7 +48,7 @@ Partial Friend Class RenraNex
         Try
             With ImagenJugadorPC
                 .Visible = False
-                .Image = Image.FromFile(Application.StartupPath() & "\" & Grafico & ".gif")
+                .Image = Image.FromFile((Application.StartupPath() & "\" & Grafico & ".gif").Replace("\", IO.Path.DirectorySeparatorChar))
                 .Visible = True
                 Select Case Grafico
                     Case "Ganar"
@@ -505,7 +505,7 @@ Partial Friend Class RenraNex
         ' from the last two draws.
         SubGenerarCartas()
 
-        CartaBanca(NumeroCartaBanca).Image = Image.FromFile(Application.StartupPath() & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg")
+        CartaBanca(NumeroCartaBanca).Image = Image.FromFile((Application.StartupPath() & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         CartaBanca(NumeroCartaBanca).Visible = True
 
         ' Insurance is offered only when the dealer's up card scores 11 and some credit is left.
@@ -515,13 +515,13 @@ Partial Friend Class RenraNex
 
         SubGenerarCartas()
 
-        CartaJugada1(NumeroCartaJugada1).Image = Image.FromFile(Application.StartupPath() & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg")
+        CartaJugada1(NumeroCartaJugada1).Image = Image.FromFile((Application.StartupPath() & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         CartaJugada1(NumeroCartaJugada1).Visible = True
 
         SubGenerarCartas()
 
         NumeroCartaJugada1 = NumeroCartaJugada1 + 1
-        CartaJugada1(NumeroCartaJugada1).Image = Image.FromFile(Application.StartupPath() & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg")
+        CartaJugada1(NumeroCartaJugada1).Image = Image.FromFile((Application.StartupPath() & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         CartaJugada1(NumeroCartaJugada1).Visible = True
 
         TexPuntoJugador.Text = Str(ValoresCartas(Cartas(NumeroCartaRepartida)) + ValoresCartas(Cartas(NumeroCartaRepartida - 1)))

@@ -28,7 +28,7 @@ Partial Friend Class RenraNex
                 NumeroCartaBanca = NumeroCartaBanca + 1
                 ' Card images load from Cartas\<card id>.jpg under the startup folder.
                 ' Image.FromFile throws if that file is missing.
-                CartaBanca(NumeroCartaBanca).Image = System.Drawing.Image.FromFile(Application.StartupPath & "\" & "Cartas" & "\" & Cartas(NumeroCartaRepartida) & ".jpg")
+                CartaBanca(NumeroCartaBanca).Image = System.Drawing.Image.FromFile((Application.StartupPath & "\" & "Cartas" & "\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                 CartaBanca(NumeroCartaBanca).Visible = True
                 ' The house total lives only in this text box and is rebuilt from scratch on
                 ' every pass. The ace reductions below are therefore redone on the whole hand
@@ -372,7 +372,7 @@ Partial Friend Class RenraNex
         CartaJugada1(NumeroCartaJugada1).Image = Nothing
         NumeroCartaJugada1 = NumeroCartaJugada1 - 1
 
-        CartaJugada2(NumeroCartaJugada2).Image = System.Drawing.Image.FromFile(Application.StartupPath & "\" & "Cartas" & "\" & Cartas(NumeroCartaRepartida) & ".jpg")
+        CartaJugada2(NumeroCartaJugada2).Image = System.Drawing.Image.FromFile((Application.StartupPath & "\" & "Cartas" & "\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
         ' Hand 2's counter ends one past the slot just filled, and the stand handler tests it
         ' for 2.
         NumeroCartaJugada2 = NumeroCartaJugada2 + 1

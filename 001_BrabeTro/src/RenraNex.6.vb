@@ -17,7 +17,7 @@ Partial Friend Class RenraNex
                 BtnApuestaDoble.Enabled = False
                 SubGenerarCartas()
                 ' Card images are loaded from the Cartas folder, named by the dealt card's number.
-                CartaJugada2(NumeroCartaJugada2).Image = Image.FromFile(Application.StartupPath & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg")
+                CartaJugada2(NumeroCartaJugada2).Image = Image.FromFile((Application.StartupPath & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                 CartaJugada2(NumeroCartaJugada2).Visible = True
                 NumeroCartaJugada2 += 1
                 CartaUltimaJugador = NumeroCartaRepartida
@@ -76,7 +76,7 @@ Partial Friend Class RenraNex
                 BtnPar.Enabled = False
                 SubGenerarCartas()
                 NumeroCartaJugada1 = NumeroCartaJugada1 + 1
-                CartaJugada1(NumeroCartaJugada1).Image = Image.FromFile(Application.StartupPath & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg")
+                CartaJugada1(NumeroCartaJugada1).Image = Image.FromFile((Application.StartupPath & "\Cartas\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
                 CartaJugada1(NumeroCartaJugada1).Visible = True
                 CartaUltimaJugador = NumeroCartaRepartida
                 ' Record where hand 1 ends so hand 2's total can start counting after this card.
@@ -208,11 +208,11 @@ Partial Friend Class RenraNex
     ''' image is in use, and a missing file throws out of this method.
     ''' </summary>
     Private Sub SubConfiguracionFondo(ByVal Imagen As String)
-        Me.BackgroundImage = Image.FromFile(Application.StartupPath & "\" & Imagen & ".jpg")
-        frmJugador.BackgroundImage = Image.FromFile(Application.StartupPath & "\" & Imagen & ".jpg")
-        frmMensaje.BackgroundImage = Image.FromFile(Application.StartupPath & "\" & Imagen & ".jpg")
-        frmPregunta.BackgroundImage = Image.FromFile(Application.StartupPath & "\" & Imagen & ".jpg")
-        frmPuntaje.BackgroundImage = Image.FromFile(Application.StartupPath & "\" & Imagen & ".jpg")
+        Me.BackgroundImage = Image.FromFile((Application.StartupPath & "\" & Imagen & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+        frmJugador.BackgroundImage = Image.FromFile((Application.StartupPath & "\" & Imagen & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+        frmMensaje.BackgroundImage = Image.FromFile((Application.StartupPath & "\" & Imagen & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+        frmPregunta.BackgroundImage = Image.FromFile((Application.StartupPath & "\" & Imagen & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+        frmPuntaje.BackgroundImage = Image.FromFile((Application.StartupPath & "\" & Imagen & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
     End Sub
 
     Private Sub MenuImagenFondo2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuImagenFondo2.Click

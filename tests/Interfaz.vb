@@ -1,0 +1,65 @@
+Imports System.Threading
+<Assembly: Xunit.CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' Runs the program's forms on one thread with a message loop, and answers each modal dialog as
+''' a user would, so no test waits on one.
+''' </summary>
+
+Public Module Interfaz
+    ''' <summary>What to do with the next modal dialogs, in order; when empty, a dialog is closed.</summary>
+    Public ReadOnly Respuestas As New Queue(Of Action(Of Form))
+    ''' <summary>Each modal dialog seen: its type, then the text of its message label if it has one.</summary>
+    Public ReadOnly Vistos As New List(Of String)
+    Private ReadOnly Atendidos As New HashSet(Of Form)
+    Private Ancla As Control
+
+    Private Sub Iniciar()
+        Dim Listo As New ManualResetEvent(False)
+        Dim Hilo As New Thread(Sub()
+                                   Ancla = New Control
+                                   Ancla.CreateControl()
+                                   Dim Reloj As New Windows.Forms.Timer With {.Interval = 30, .Enabled = True}
+                                   AddHandler Reloj.Tick, AddressOf Atender
+                                   Listo.Set()
+                                   Application.Run()
+                               End Sub)
+        Hilo.SetApartmentState(ApartmentState.STA)
+        Hilo.IsBackground = True
+        Hilo.Start()
+        Listo.WaitOne()
+    End Sub
+
+    Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
+        Atendidos.RemoveWhere(Function(f) Not f.Visible)
+        For Each Dialogo As Form In Application.OpenForms.Cast(Of Form).ToList
+            If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not Atendidos.Contains(Dialogo) Then
+                Atendidos.Add(Dialogo)
+                Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).FirstOrDefault
+                Vistos.Add(Dialogo.GetType.Name & If(Etiqueta Is Nothing, "", ": " & Etiqueta.Text))
+                ' Answered after this tick returns: a timer does not tick again while its handler runs.
+                Dim Respuesta As Action(Of Form) = If(Respuestas.Count > 0, Respuestas.Dequeue(), Sub(d) d.Close())
+                Ancla.BeginInvoke(Respuesta, Dialogo)
+            End If
+        Next
+    End Sub
+
+    ''' <summary>Runs Accion on the forms' thread and waits for it; its exception is thrown here.</summary>
+    Public Sub Ejecutar(ByVal Accion As Action)
+        If Ancla Is Nothing Then Iniciar()
+        Dim Fallo As Exception = Nothing
+        Ancla.Invoke(Sub()
+                         Try
+                             Accion()
+                         Catch ex As Exception
+                             Fallo = ex
+                         End Try
+                     End Sub)
+        If Fallo IsNot Nothing Then Throw New Exception(Fallo.Message, Fallo)
+    End Sub
+
+    ''' <summary>Answers the next dialog by clicking the named button.</summary>
+    Public Sub Pulsar(ByVal Boton As String)
+        Respuestas.Enqueue(Sub(f) CType(f.Controls.Find(Boton, True)(0), Button).PerformClick())
+    End Sub
+End Module
