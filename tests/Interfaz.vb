@@ -31,17 +31,31 @@ Public Module Interfaz
     End Sub
 
     Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
-        Atendidos.RemoveWhere(Function(f) Not f.Visible)
         For Each Dialogo As Form In Application.OpenForms.Cast(Of Form).ToList
             If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not Atendidos.Contains(Dialogo) Then
                 Atendidos.Add(Dialogo)
+                AddHandler Dialogo.VisibleChanged, AddressOf Oculto
                 Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).FirstOrDefault
                 Vistos.Add(Dialogo.GetType.Name & If(Etiqueta Is Nothing, "", ": " & Etiqueta.Text))
                 ' Answered after this tick returns: a timer does not tick again while its handler runs.
                 Dim Respuesta As Action(Of Form) = If(Respuestas.Count > 0, Respuestas.Dequeue(), Sub(d) d.Close())
-                Ancla.BeginInvoke(Respuesta, Dialogo)
+                Ancla.BeginInvoke(Sub()
+                                      Try
+                                          Respuesta(Dialogo)
+                                      Catch ex As Exception
+                                          Vistos.Add("Fallo: " & ex.Message)
+                                          Dialogo.Close()
+                                      End Try
+                                  End Sub)
             End If
         Next
+    End Sub
+
+    Private Sub Oculto(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Dialogo = CType(sender, Form)
+        If Dialogo.Visible Then Exit Sub
+        Atendidos.Remove(Dialogo)
+        RemoveHandler Dialogo.VisibleChanged, AddressOf Oculto
     End Sub
 
     ''' <summary>Runs Accion on the forms' thread and waits for it; its exception is thrown here.</summary>
@@ -56,6 +70,11 @@ Public Module Interfaz
                          End Try
                      End Sub)
         If Fallo IsNot Nothing Then Throw New Exception(Fallo.Message, Fallo)
+    End Sub
+
+    ''' <summary>Moves the mouse over a control, as its MouseMove handlers see it.</summary>
+    Public Sub Mover(ByVal Control As Control)
+        GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0)})
     End Sub
 
     ''' <summary>Answers the next dialog by clicking the named button.</summary>

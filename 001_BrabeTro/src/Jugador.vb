@@ -119,6 +119,7 @@ Friend Class Jugador
                 Dim Fila As DataRow
                 Fila = Operacion.TTabla2.Rows(0)
                 Fila.Delete()
+                Operacion.BDTabla2.Update(Operacion.TTabla2)
                 Mensaje = "Los datos del jugador """ & ListaJugadores.Text & """ han sido eliminados."
                 Operacion.SubLlamarMensaje(Mensaje, "I")
 

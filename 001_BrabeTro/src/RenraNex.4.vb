@@ -19,7 +19,7 @@ Partial Friend Class RenraNex
             ' Redraws until the card differs from every earlier slot of the current deal. Because
             ' of this, a single deal can never hold more than 52 distinct cards without this loop
             ' spinning forever.
-            For Variable As Integer = 1 To CByte(NumeroCartaRepartida - 1)
+            For Variable As Integer = 2 To CByte(NumeroCartaRepartida - 1)
                 If Cartas(NumeroCartaRepartida) = Cartas(Variable) Then Repetida = True
             Next Variable
             If Repetida = False Then Exit Do
@@ -29,12 +29,12 @@ Partial Friend Class RenraNex
     End Sub
 
     ''' <summary>
-    ''' Every box passed in gets the Window background, whichever role it is given.
+    ''' Paints the winner's box green and the loser's red; the box that does not play stays plain.
     ''' </summary>
     Private Sub SubFondoGanador(ByRef TexGanador As TextBox, ByRef TexPerdedor As TextBox, ByRef TexNoJuega As TextBox)
 
-        TexGanador.BackColor = System.Drawing.SystemColors.Window
-        TexPerdedor.BackColor = System.Drawing.SystemColors.Window
+        TexGanador.BackColor = System.Drawing.Color.LightGreen
+        TexPerdedor.BackColor = System.Drawing.Color.LightSalmon
         TexNoJuega.BackColor = System.Drawing.SystemColors.Window
 
     End Sub
@@ -106,7 +106,7 @@ Partial Friend Class RenraNex
 
             Randomize(System.DateTime.Now.Millisecond)
 
-            WebPropaganda.Navigate("http://www.juegos.example/propaganda3.htm")
+            WebPropaganda.Navigate("http://www.telterix.example/propaganda3.htm")
 
             ' Expects at least one Configuracion row. Multimedia must convert to Boolean and Skin
             ' to Integer; a Skin outside 1–4 leaves the background untouched.
@@ -410,6 +410,7 @@ Partial Friend Class RenraNex
 
     Public Sub MenuNuevo_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MenuNuevo.Click
         TexCredito.Text = Str(FnCreditoInicial())
+        GlbCreditoActual = FnCreditoInicial()
         TexEstado.Text = "Tienes apostar o pedir carta, realizando clic sobre los Botones habilitados"
         GlbCantidadJugadas = 0
         MenuNuevo.Enabled = False
@@ -529,7 +530,7 @@ Partial Friend Class RenraNex
         ' Two aces score 22; one is counted as 1, giving 12.
         If Val(TexPuntoJugador.Text) = 22 Then TexPuntoJugador.Text = "12"
 
-        If (Val(TexCredito.Text) <> 0 And Val(TexPuntoJugador.Text) = 9 Or Val(TexPuntoJugador.Text) = 10 Or Val(TexPuntoJugador.Text) = 11) Then BtnApuestaDoble.Enabled = True
+        If Val(TexCredito.Text) <> 0 And (Val(TexPuntoJugador.Text) = 9 Or Val(TexPuntoJugador.Text) = 10 Or Val(TexPuntoJugador.Text) = 11) Then BtnApuestaDoble.Enabled = True
 
         ' Pairs are decided by score, so a 10 and a king (both 10) can be split.
         If Val(TexCredito.Text) <> 0 And ValoresCartas(Cartas(NumeroCartaRepartida)) = ValoresCartas(Cartas(NumeroCartaRepartida - 1)) Then BtnPar.Enabled = True
@@ -576,8 +577,8 @@ Partial Friend Class RenraNex
                 TexCredito.Text = Str(Val(TexCredito.Text) - 1)
             End If
 
-            ' Insurance stops when it reaches half the main bet, e.g. bet 6 allows insurance 3.
-            If Val(TexApuestaSeguro.Text) = Val(TexApuesta.Text) / 2 Then BtnApostar.Enabled = False
+            ' Insurance stops when it reaches half the main bet, e.g. bet 6 allows insurance 3 and bet 5 allows 2.
+            If Val(TexApuestaSeguro.Text) >= Int(Val(TexApuesta.Text) / 2) Then BtnApostar.Enabled = False
 
             BtnPedir.Enabled = True
             BtnDetener.Enabled = True

@@ -48,7 +48,7 @@ Partial Friend Class RenraNex
                         For Res = (CartaUltimaJugador + 1) To NumeroCartaRepartida
                             If ValoresCartas(Cartas(Res)) = 11 Then
                                 TexPuntoBanca.Text = Str(Val(TexPuntoBanca.Text) - 10)
-                                If Val(TexPuntoBanca.Text) < 21 Then
+                                If Val(TexPuntoBanca.Text) <= 21 Then
                                     Exit For
                                 End If
                             End If
@@ -373,6 +373,9 @@ Partial Friend Class RenraNex
         NumeroCartaJugada1 = NumeroCartaJugada1 - 1
 
         CartaJugada2(NumeroCartaJugada2).Image = System.Drawing.Image.FromFile((Application.StartupPath & "\" & "Cartas" & "\" & Cartas(NumeroCartaRepartida) & ".jpg").Replace("\", IO.Path.DirectorySeparatorChar))
+        CartaJugada2(NumeroCartaJugada2).Visible = True
+        ' Hand 2 counts its hits from the cards dealt after this one.
+        CartaUltimaJugador1 = NumeroCartaRepartida
         ' Hand 2's counter ends one past the slot just filled, and the stand handler tests it
         ' for 2.
         NumeroCartaJugada2 = NumeroCartaJugada2 + 1
@@ -398,8 +401,8 @@ Partial Friend Class RenraNex
 
         ' Disabled so the same pair cannot be split again.
         BtnPar.Enabled = False
-        If Val(TexCredito.Text) <> 0 And Val(TexPuntoJugador.Text) = 9 Or Val(TexPuntoJugador.Text) = 10 Or _
-            Val(TexPuntoJugador.Text) = 11 Then
+        If Val(TexCredito.Text) <> 0 And (Val(TexPuntoJugador.Text) = 9 Or Val(TexPuntoJugador.Text) = 10 Or _
+            Val(TexPuntoJugador.Text) = 11) Then
             BtnApuestaDoble.Enabled = True
         Else
             BtnApuestaDoble.Enabled = False

@@ -167,7 +167,9 @@ Partial Friend Class RenraNex
         ' converted to a number by Visual Basic. If credit is short, the whole remaining credit is
         ' added instead and credit drops to 0. For example, with credit 30 and bet 50 the bet
         ' becomes 80; with credit 100 and bet 50 it becomes 100 and credit 50.
-        If Val(TexCredito.Text) - ((Val(TexApuesta.Text) * 2) - TexApuesta.Text) < 0 Then
+        ' Hand 2, once hand 1 is finished, doubles its own bet.
+        Dim Apuesta As TextBox = If(NumeroCartaJugada1 = 34, TexApuestaPar, TexApuesta)
+        If Val(TexCredito.Text) - ((Val(Apuesta.Text) * 2) - Apuesta.Text) < 0 Then
             If NumeroCartaJugada1 = 34 Then
                 TexApuestaPar.Text = Str(Val(TexApuestaPar.Text) + Val(TexCredito.Text))
                 ApuestaDoblePar = True
@@ -177,7 +179,7 @@ Partial Friend Class RenraNex
             End If
             TexCredito.Text = "0"
         Else
-            TexCredito.Text = Str(Val(TexCredito.Text) - ((Val(TexApuesta.Text) * 2) - TexApuesta.Text))
+            TexCredito.Text = Str(Val(TexCredito.Text) - ((Val(Apuesta.Text) * 2) - Apuesta.Text))
             If NumeroCartaJugada1 = 34 Then
                 TexApuestaPar.Text = Str(Val(TexApuestaPar.Text) * 2)
                 ApuestaDoblePar = True
