@@ -9,6 +9,8 @@ Imports System.Threading
 Public Module Interfaz
     ''' <summary>What to do with the next modal dialogs, in order; when empty, a dialog is closed.</summary>
     Public ReadOnly Respuestas As New Queue(Of Action(Of Form))
+    ''' <summary>What to do with every dialog of a type (by its name), before the queue is asked.</summary>
+    Public ReadOnly PorTipo As New Dictionary(Of String, Action(Of Form))
     ''' <summary>Each modal dialog seen: its type, then the text of its message label if it has one.</summary>
     Public ReadOnly Vistos As New List(Of String)
     Private ReadOnly Atendidos As New HashSet(Of Form)
@@ -38,7 +40,13 @@ Public Module Interfaz
                 Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).FirstOrDefault
                 Vistos.Add(Dialogo.GetType.Name & If(Etiqueta Is Nothing, "", ": " & Etiqueta.Text))
                 ' Answered after this tick returns: a timer does not tick again while its handler runs.
-                Dim Respuesta As Action(Of Form) = If(Respuestas.Count > 0, Respuestas.Dequeue(), Sub(d) d.Close())
+                ' An error box (MessageBox) is only recorded and closed; the queue answers the program's dialogs.
+                Dim Respuesta As Action(Of Form) = Sub(d) d.Close()
+                If PorTipo.ContainsKey(Dialogo.GetType.Name) Then
+                    Respuesta = PorTipo(Dialogo.GetType.Name)
+                ElseIf Respuestas.Count > 0 And Dialogo.GetType.Name <> "MessageBoxForm" Then
+                    Respuesta = Respuestas.Dequeue()
+                End If
                 Ancla.BeginInvoke(Sub()
                                       Try
                                           Respuesta(Dialogo)

@@ -74,5 +74,15 @@ namespace MSWinsockLib
         [DispId(71)]
         [MethodImpl(MethodImplOptions.InternalCall)]
         public virtual extern void Bind([In][MarshalAs(UnmanagedType.Struct)] [Optional] object LocalPort, [In][MarshalAs(UnmanagedType.Struct)] [Optional] object LocalIP);
+
+        // Events:
+
+        public virtual extern event DMSWinsockControlEvents_ErrorEventHandler Error;
+        public virtual extern event DMSWinsockControlEvents_DataArrivalEventHandler DataArrival;
+        public virtual extern event DMSWinsockControlEvents_ConnectEventHandler ConnectEvent;
+        public virtual extern event DMSWinsockControlEvents_ConnectionRequestEventHandler ConnectionRequest;
+        public virtual extern event DMSWinsockControlEvents_CloseEventHandler CloseEvent;
+        public virtual extern event DMSWinsockControlEvents_SendProgressEventHandler SendProgress;
+        public virtual extern event DMSWinsockControlEvents_SendCompleteEventHandler SendComplete;
     }
 }

@@ -8,7 +8,7 @@ Friend Class Activar
   Private Sub Activar_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
     Try
       ' A missing icon file skips the next line too, leaving the status code empty.
-      Image3.Image = Image.FromFile(Application.StartupPath & "\Shut Down.ico")
+      Image3.Image = Image.FromFile((Application.StartupPath & "\Shut Down.ico").Replace("\", IO.Path.DirectorySeparatorChar))
 
       TexCodigo.Text = FnCodigoEstadoVisual()
 

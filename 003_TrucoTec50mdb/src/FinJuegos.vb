@@ -21,35 +21,35 @@ Friend Class FinJuegos
                         ' The text is set before the icon loads. If the icon file is missing from
                         ' the startup folder, the message still shows and the error box below
                         ' appears.
-                        Me.Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\1839.ico")
+                        Me.Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\1839.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                     ElseIf Val(.TexComputadora.Text) - Val(.TexJugador.Text) >= 5 Then
                         ' Rnd() is in [0, 1), so each of the two texts shows about half the time.
                         If Rnd() < 0.5 Then
                             Me.EqtMensaje.Text = Exclamacion & "La próxima vez te dejo ganar.. TE GANE EL JUEGO!!."
-                            Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 011.ico")
+                            Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 011.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                         Else
                             Me.EqtMensaje.Text = " TE GANE EL JUEGO!!." & Chr(13) & Chr(10) & "Cuidado! No vienes bien para el juego remoto."
-                            Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 006.ico")
+                            Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 006.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                         End If
                     Else
                         Me.EqtMensaje.Text = Exclamacion & "JE!! TE GANE EL JUEGO!!." & Chr(13) & Chr(10) & "Fue parejo! En juego remoto la vas a pelear."
-                        Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 004.ico")
+                        Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 004.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                     End If
                 Else
                     If Val(.TexJugador.Text) - Val(.TexComputadora.Text) >= 8 Then
                         Me.EqtMensaje.Text = Exclamacion & "Me aplastaste!! Me ganaste el juego!!." & Chr(13) & Chr(10) & "Juega en forma remota, vas a ganar!"
-                        Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 001.ico")
+                        Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 001.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                     ElseIf Val(.TexJugador.Text) - Val(.TexComputadora.Text) >= 5 Then
                         If Rnd() < 0.5 Then
                             Me.EqtMensaje.Text = Exclamacion & "Ok!! Me ganaste el juego!!."
-                            Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 005.ico")
+                            Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 005.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                         Else
                             Me.EqtMensaje.Text = Exclamacion & "Quiero llorar. Me ganaste el juego!!." & Chr(13) & Chr(10) & "¡Vienes bien! En el juego remoto puedes ganar."
-                            Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 010.ico")
+                            Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 010.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                         End If
                     Else
                         Me.EqtMensaje.Text = Exclamacion & "No puedo perder así!! Me ganaste el juego!!." & Chr(13) & Chr(10) & "¡Viene peleado! Con suerte ganas en el juego remoto."
-                        Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\ma_smile 007.ico")
+                        Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\ma_smile 007.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                     End If
                 End If
             End With

@@ -10,7 +10,7 @@ Friend Class FinJuegosRemoto
                 .BarraEstado.Items(0).Text = "¡¡¡Se ha llegado al final del Juego!!!"
                 ' The single icon loads before any text. If it fails, the exception skips every
                 ' message assignment and the label stays empty.
-                Me.Imagen.BackgroundImage = Drawing.Image.FromFile(Application.StartupPath & "\SueldoTec 32x32.ico")
+                Me.Imagen.BackgroundImage = Drawing.Image.FromFile((Application.StartupPath & "\SueldoTec 32x32.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                 ' Uses the same rule and the same 8 and 5 margins as the game against the
                 ' computer.
                 If Val(.TexComputadora.Text) >= CantidadPuntos Then

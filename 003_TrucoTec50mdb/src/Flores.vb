@@ -738,7 +738,7 @@ Friend Class Flores
             ' before replaying the call. The UI thread does nothing else meanwhile.
             StrInicioHora = TimeString
             Do
-            Loop While DateDiff(DateInterval.Second, StrInicioHora, TimeString) <= 1
+            Loop While DateDiff(DateInterval.Second, StrInicioHora, CDate(TimeString)) <= 1
 
             Select Case CantoFlor
 

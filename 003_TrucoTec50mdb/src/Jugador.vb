@@ -19,7 +19,7 @@ Friend Class Jugador
         Dim I As Integer
 
         Try
-            Image2.BackgroundImage = Image.FromFile(Application.StartupPath & "\ma_smile 006.ico")
+            Image2.BackgroundImage = Image.FromFile((Application.StartupPath & "\ma_smile 006.ico").Replace("\", IO.Path.DirectorySeparatorChar))
             WebPropaganda.Navigate("http://www.publicidad.example/propaganda2.htm")
             WebPropaganda.Left = 34
             WebPropaganda.Top = 0

@@ -247,11 +247,11 @@ Module Operacion
                 ' the year, and the second takes the last four. A date format without "/" makes
                 ' InStr return 0, so Left gets a negative length and throws.
                 If Len(Today) <= 8 And InStr(Today, "/") = 3 Or Len(Today) < 8 Then
-                    CodigoDiaNumerico = Trim(Str(Val(Left(Today, InStr(Today, "/") - 1)) + 136)) & Trim(Str(Val(Mid(Today, InStr(Today, "/") + 1, InStr(4, Today, "/") - InStr(Today, "/") - 1)) + 10)) & Trim(Right(Today, 2))
+                    CodigoDiaNumerico = Trim(Str(Val(Left(Today, InStr(Today, "/") - 1)) + 136)) & Trim(Str(Val(Mid(Today, InStr(Today, "/") + 1, InStr(4, CStr(Today), "/") - InStr(Today, "/") - 1)) + 10)) & Trim(Right(Today, 2))
                 Else
-                    CodigoDiaNumerico = Trim(Str(Val(Left(Today, InStr(Today, "/") - 1)) + 136)) & Trim(Str(Val(Mid(Today, InStr(Today, "/") + 1, InStr(4, Today, "/") - InStr(Today, "/") - 1)) + 10)) & Trim(Str((Val(Right(Today, 4)) * 2) - 262))
+                    CodigoDiaNumerico = Trim(Str(Val(Left(Today, InStr(Today, "/") - 1)) + 136)) & Trim(Str(Val(Mid(Today, InStr(Today, "/") + 1, InStr(4, CStr(Today), "/") - InStr(Today, "/") - 1)) + 10)) & Trim(Str((Val(Right(Today, 4)) * 2) - 262))
                 End If
-                Semana = Str(TTbl.Rows.Count + 34)
+                Semana = Str(TTbl3.Rows.Count + 34)
                 CodigoSemana = CShort(Val(TTbl2Reg("Numero").ToString) + 12)
                 PrintLine(2, CodigoDiaNumerico)
                 PrintLine(2, Semana)
@@ -291,9 +291,9 @@ Module Operacion
                     FileClose()
                     FileOpen(2, System.IO.Path.Combine(System.Environment.GetEnvironmentVariable("windir"), "Fonts") & "\Vivaldii.txt", OpenMode.Output)
                     PrintLine(2, CodigoDiaNumerico)
-                    PrintLine(2, Str(TTbl.Rows.Count + 34))
+                    PrintLine(2, Str(TTbl3.Rows.Count + 34))
                     PrintLine(2, CodigoSemana)
-                    Semana = Str(TTbl.Rows.Count + 34)
+                    Semana = Str(TTbl3.Rows.Count + 34)
                     CodigoNumerico = GetSetting("Cotru50", "Chafe", "Serie", 0)
                     ' The day code in the file must match the registry value after the same offset
                     ' used when it was saved above is added back. Any mismatch blocks new games.
@@ -475,7 +475,7 @@ Module Operacion
         With JugadorPC
             .Top = Y
             .Left = X
-            .Image = Bitmap.FromFile(Application.StartupPath & "\Imagen\" & Archivo & ".gif")
+            .Image = Bitmap.FromFile((Application.StartupPath & "\Imagen\" & Archivo & ".gif").Replace("\", IO.Path.DirectorySeparatorChar))
         End With
     End Sub
     Public Sub DesactivarBtn(ByVal Formulario As Form)
@@ -533,7 +533,7 @@ Module Operacion
                 Sonido.NombreDeArchivo = Application.StartupPath & "\" & Carpeta & Archivo & ".wav"
                 FechaSonora = TimeString
                 Do
-                Loop Until DateDiff(DateInterval.Second, FechaSonora, TimeString) > 0.8
+                Loop Until DateDiff(DateInterval.Second, FechaSonora, CDate(TimeString)) > 0.8
                 Sonido.Reproducir()
             End If
         Catch excepcion As Exception
@@ -1289,10 +1289,10 @@ Module Operacion
             With FrmMensaje
                 Select Case Tipo
                     Case C
-                        .Imagen.BackgroundImage = Bitmap.FromFile(Application.StartupPath & "\132.ico")
+                        .Imagen.BackgroundImage = Bitmap.FromFile((Application.StartupPath & "\132.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                     Case I
-                        .Imagen.BackgroundImage = Bitmap.FromFile(Application.StartupPath & "\APPS Info.ico")
-                    Case Ex : .Imagen.BackgroundImage = Bitmap.FromFile(Application.StartupPath & "\warning.ico")
+                        .Imagen.BackgroundImage = Bitmap.FromFile((Application.StartupPath & "\APPS Info.ico").Replace("\", IO.Path.DirectorySeparatorChar))
+                    Case Ex : .Imagen.BackgroundImage = Bitmap.FromFile((Application.StartupPath & "\warning.ico").Replace("\", IO.Path.DirectorySeparatorChar))
                 End Select
                 ' The message form is one shared instance. The disabled Aceptar button and the
                 ' visible wait label set here remain on it for later calls unless something else

@@ -8,7 +8,7 @@ Friend Class SeleccionContrincante
 
 			' Loading the icon file comes first, so if it is missing the catch below skips the
 			' level setup and the stored value stays as it was.
-			Image2.BackgroundImage = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\ma_smile 006.ico")
+			Image2.BackgroundImage = System.Drawing.Image.FromFile((System.Windows.Forms.Application.StartupPath & "\ma_smile 006.ico").Replace("\", IO.Path.DirectorySeparatorChar))
 			Icon = New System.Drawing.Icon(System.Windows.Forms.Application.StartupPath & "\ma_smile 006.ico")
 			' A value of 4 locks the choice to the lowest level; checking that button makes its
 			' handler overwrite 4 with 0.

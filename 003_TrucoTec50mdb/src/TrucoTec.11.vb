@@ -75,9 +75,9 @@ Partial Friend Class TrucoTec
 			ContrincanteSeleccionInicio = 3
 			IrMazo = False
 			
-			CartaFondo4.BackgroundImage = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\Fondo.png")
-			CartaFondo5.BackgroundImage = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\Fondo.png")
-			CartaFondo6.BackgroundImage = System.Drawing.Image.FromFile(System.Windows.Forms.Application.StartupPath & "\Fondo.png")
+			CartaFondo4.BackgroundImage = System.Drawing.Image.FromFile((System.Windows.Forms.Application.StartupPath & "\Fondo.png").Replace("\", IO.Path.DirectorySeparatorChar))
+			CartaFondo5.BackgroundImage = System.Drawing.Image.FromFile((System.Windows.Forms.Application.StartupPath & "\Fondo.png").Replace("\", IO.Path.DirectorySeparatorChar))
+			CartaFondo6.BackgroundImage = System.Drawing.Image.FromFile((System.Windows.Forms.Application.StartupPath & "\Fondo.png").Replace("\", IO.Path.DirectorySeparatorChar))
 			
 			'Inicializar la ayuda
 			Ayuda.HelpNamespace = System.Windows.Forms.Application.StartupPath() & "\Ayuda.chm"

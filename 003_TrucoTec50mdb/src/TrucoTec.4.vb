@@ -12,7 +12,6 @@ Partial Class TrucoTec
     Public WithEvents EqtPC As System.Windows.Forms.Label
 #End Region
 
-    Private Property Sonido As Reproductor
     ''' <summary>
     ''' Text stored in a hand box for a tied hand. SubArbitroConexion compares it by value.
     ''' </summary>

@@ -282,7 +282,7 @@ Partial Friend Class TrucoTec
 											Operacion.SubMensajeSonoro("Ganar mano")
 											Operacion.FrmFinRonda.EqtMensaje.Text = Operacion.Exclamacion & "Las tres manos fueron empate!! Te gané el truco por mano. Presiona el botón deseado, que terminó la ronda.."
 										Else
-											Operacion.SubMensajeSonoro("Peder mano")
+											Operacion.SubMensajeSonoro("Perder mano")
 											Operacion.FrmFinRonda.EqtMensaje.Text = Operacion.Exclamacion & "Las tres manos fueron empate!! Con suerte cualquiera. Me ganaste esta ronda por mano. Presiona el botón deseado, que terminó la ronda.."
 										End If
 										
@@ -301,7 +301,7 @@ Partial Friend Class TrucoTec
 										
 										
 									Else
-										Operacion.SubMensajeSonoro("Peder mano")
+										Operacion.SubMensajeSonoro("Perder mano")
 										BarraEstado.Items(0).Text = "El juego se trasladó a la ventana central, realiza clic en los botones activos de dicha ventana"
 										Operacion.FrmFinRonda.EqtMensaje.Text = Operacion.Exclamacion & "Con suerte cualquiera. Me ganaste esta vez. Presiona el botón deseado, que terminó la ronda.."
 										Operacion.FrmFinRonda.ShowDialog()

@@ -3,11 +3,6 @@ Friend Partial Class TrucoTec
 
 #Region " Código generado por el Diseñador de Windows Forms "
 
-    ''' <summary>
-    ''' Assigning a new object to a WithEvents field detaches the Handles methods from the old one
-    ''' and attaches them to the new one; setting it to Nothing silences them.
-    ''' </summary>
-    Private WithEvents Sonido As Reproductor
     Friend WithEvents ImagenJugadorPC As System.Windows.Forms.PictureBox
     Friend WithEvents MenuActualizacion As System.Windows.Forms.MenuItem
     ''' <summary>

@@ -99,6 +99,7 @@ Public Class RenraNexTests
     Public Sub UnaManoRepartePrimeroBancaYDosCartasAlJugador()
         Dim F = Iniciar()
         Ejecutar(Sub()
+                     Operacion.GlbCreditoActual = 0
                      F.MenuNuevo.PerformClick()
                      Assert.Equal(80, Operacion.GlbCreditoActual)
                      Assert.False(F.BtnPedir.Enabled)
