@@ -165,6 +165,7 @@ Friend Class ConfiguracionVoz
             OpnPerderMano.Enabled = True
             OpnPerderPartido.Enabled = True
             OpnEhh.Enabled = True
+            OpnMentira.Enabled = True
             BtnRestablecer.Enabled = True
             Call SubGuardarSonido(False)
         End If

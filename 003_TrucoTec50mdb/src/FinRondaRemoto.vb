@@ -28,6 +28,7 @@ Friend Class FinRondaRemoto
                 MensajeForm.EqtEspera.Visible = True
                 MensajeForm.EqtEspera.Text = "Esperar 5 seg."
                 MensajeForm.TiempoEspera.Interval = 1000
+                MensajeForm.TiempoEspera.Enabled = True
                 MensajeForm = Nothing
             End If
             Mensaje = "Felicitaciones, Tu tanto es correcto!!"

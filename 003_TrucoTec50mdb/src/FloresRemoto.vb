@@ -101,7 +101,7 @@ Friend Class FloresRemoto
 			MensajeCerrar = False
 			Me.Close()
 		Else
-			If QuienEsMano = "Computadora" Then
+			If Trim(QuienEsMano) = Trim(TrucoTec.EqtPC.Text) Then
 				SubEnviarRemoto("AceptoFlorCantaLocal")
 				BtnAceptar.Enabled = False
 				BtnJuego.Enabled = False

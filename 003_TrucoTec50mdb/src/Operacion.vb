@@ -232,6 +232,8 @@ Module Operacion
         Else
             Estado = Evaluacion
             EstadoExperto = False
+            ' Evaluation stays active unless one of the checks below finds the marker altered.
+            EvaluacionActivo = True
             CodigoDiaNumerico = ""
             Semana = ""
             SubAbrirTblBD2("SELECT * FROM Configuracion")
@@ -1302,6 +1304,7 @@ Module Operacion
                     .EqtEspera.Visible = True
                     .EqtEspera.Text = "Esperar 5 seg."
                     .TiempoEspera.Interval = 1000
+                    .TiempoEspera.Enabled = True
                 End If
                 .EqtMensaje.Text = Mensaje
                 .Width = .EqtMensaje.Width + 130
@@ -1341,11 +1344,11 @@ Module Operacion
                 Case Evaluacion
                     .MenuNuevoJuego.Enabled = True
                     .WebPublicidad.Visible = True
-                    .WebPublicidad.Navigate("http://www.juegosdecartas.example/propaganda2.htm")
+                    .WebPublicidad.Navigate("http://www.juegos.example/propaganda2.htm")
                 Case "Expirado"
                     .MenuNuevoJuego.Enabled = False
                     .WebPublicidad.Visible = True
-                    .WebPublicidad.Navigate("http://www.juegosdecartas.example/propaganda2.htm")
+                    .WebPublicidad.Navigate("http://www.juegos.example/propaganda2.htm")
             End Select
         End With
     End Sub
@@ -1424,7 +1427,7 @@ Module Operacion
         ActualizacionSoftware = False
         ActualizacionVersion = False
         Try
-            DatoVersion = FnRetHTML("http://www.juegosdecartas.example/versionsoftwareactual.txt")
+            DatoVersion = FnRetHTML(My.Settings.SitioActualizacion & "/versionsoftwareactual.txt")
             ' The closing ";" is searched from a fixed offset. If it lies before the marker, or
             ' the marker is missing and IndexOf returns -1, Substring throws and the Catch below
             ' runs.

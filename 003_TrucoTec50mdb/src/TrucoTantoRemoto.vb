@@ -30,9 +30,9 @@ Friend Class TrucoTantoRemoto
         QuienCantaTruco = JugadorActivo
 
         ' The label text must have at least 7 characters, or Right gets a negative length and
-        ' throws. Only the text after the first 7 characters is sent; for a 12-character label,
-        ' that is its last 5.
-        SubEnviarRemoto("Querer" & Microsoft.VisualBasic.Right(EqtTruco.Text, Len(EqtTruco.Text) - 7))
+        ' throws. The text after "Cantó: " is sent inside a second pair of marks, as the
+        ' receiver reads it: "¡Truco!" goes as "Querer¡¡Truco!!".
+        SubEnviarRemoto("Querer¡" & Microsoft.VisualBasic.Right(EqtTruco.Text, Len(EqtTruco.Text) - 7) & "!")
 
         If Retruque = True Then
             Retruque = False

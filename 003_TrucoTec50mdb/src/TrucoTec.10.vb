@@ -470,10 +470,10 @@ Partial Friend Class TrucoTec
 			.EqtFlor.Text = "Cantó: " & Mensaje
 			' A message matching neither case leaves the buttons in their previous state.
 			Select Case Mensaje
-				Case "¡Con flor juego!"
+				Case "Con Flor juego."
 					.BtnAchico.Enabled = True
 					.BtnJuego.Enabled = False
-				Case "¡Contra Flor al juego!"
+				Case "Contra Flor al juego."
 					.BtnAchico.Enabled = True
 					.BtnJuego.Enabled = False
 					.BtnContra.Enabled = False

@@ -48,10 +48,9 @@ Partial Friend Class TrucoTec
                     End If
                 'Sonido Carta. Disponible
                 Case "sonido carta", "sonidocarta"
-                    ' The Si and No items are set as an exclusive pair that mirrors
-                    ' MenuSonidoCarta.Checked. MenuSonidoCarta's own Checked state is not changed
-                    ' by this command.
-                    If MenuSonidoCarta.Checked Then
+                    ' The command switches the card sound: the Si and No items are set as an
+                    ' exclusive pair, turned the other way.
+                    If MenuSonidoCartaNo.Checked Then
                         MenuSonidoCartaSi.Checked = True
                         MenuSonidoCartaNo.Checked = False
                     Else
@@ -60,9 +59,8 @@ Partial Friend Class TrucoTec
                     End If
                 'Sonido PC. Desactivado
                 Case "sonido pc", "sonidopc", "sonido compu", "sonidocompu"
-                    ' Same pairing as the card sound: MenuVozPCSi and MenuVozPCNo follow
-                    ' MenuVozPC.Checked. MenuVozPC itself is left as it is.
-                    If MenuVozPC.Checked Then
+                    ' Same switch as the card sound, for MenuVozPCSi and MenuVozPCNo.
+                    If MenuVozPCNo.Checked Then
                         MenuVozPCSi.Checked = True
                         MenuVozPCNo.Checked = False
                     Else
@@ -87,9 +85,8 @@ Partial Friend Class TrucoTec
                     End If
                 'Puntaje 15 puntos. Deshabilitado
                 Case "15 puntos", "15puntos", "15"
-                    ' Both score commands are gated by the MenuPuntaje parent item, not by
-                    ' MenuPuntaje15 or MenuPuntaje30.
-                    If MenuPuntaje.Enabled Then
+                    ' Each score command is gated by its own item, which a game in course disables.
+                    If MenuPuntaje15.Enabled Then
                         MenuPuntaje15_Click(MenuPuntaje15, New System.EventArgs())
                     Else
                         'Comando desactivado
@@ -97,7 +94,7 @@ Partial Friend Class TrucoTec
                     End If
                 'Puntaje 30 puntos. Desactivado
                 Case "30 puntos", "30puntos", "30"
-                    If MenuPuntaje.Enabled Then
+                    If MenuPuntaje30.Enabled Then
                         MenuPuntaje30_Click(MenuPuntaje30, New System.EventArgs())
                     Else
                         'Comando desactivado
@@ -165,7 +162,7 @@ Partial Friend Class TrucoTec
                     End If
                 'Flor Con Con envido primero. Desactivado
                 Case "con flor", "conflor"
-                    If MenuFlor.Enabled Then
+                    If MenuFlorSi.Enabled Then
                         MenuFlorSi_Click(MenuFlorSi, New System.EventArgs())
                     Else
                         'Comando desactivado
@@ -173,7 +170,7 @@ Partial Friend Class TrucoTec
                     End If
                 'Flor Sin
                 Case "sin flor", "sinflor"
-                    If MenuFlor.Enabled Then
+                    If MenuFlorNo.Enabled Then
                         MenuFlorNo_Click(MenuFlorNo, New System.EventArgs())
                     Else
                         'Comando desactivado

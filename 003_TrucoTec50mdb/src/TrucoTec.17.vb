@@ -150,6 +150,7 @@ Partial Friend Class TrucoTec
         Me.BackgroundImage = Nothing
         FrmPublicidad.BackgroundImage = Nothing
         FrmActivar.BackgroundImage = Nothing
+        FrmActualizacion.BackgroundImage = Nothing
         FrmMensaje.BackgroundImage = Nothing
         FrmPregunta.BackgroundImage = Nothing
         FrmCantoTrucos.BackgroundImage = Nothing

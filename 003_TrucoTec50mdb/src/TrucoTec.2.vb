@@ -479,7 +479,7 @@ Partial Friend Class TrucoTec
 					' branch; the field otherwise keeps whatever an earlier SubCartasPorTanto call
 					' left in it.
 					ValorTrucoPosible = 14
-					If Operacion.ValorCartaMano3JugadaJugador <> 13 And Not Operacion.FnTerceraJugadorMejor(PosicionJugadorMano) Then
+					If Operacion.ValorCartaMano3JugadaJugador <> 13 And Not Operacion.FnTerceraJugadorMejor(Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano))) Then
 						' Equal values count as a win only when TexMano1 shows "Computadora".
 						If Operacion.ValorCartaMano3JugadaJugador > Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) Or (Operacion.ValorCartaMano3JugadaJugador = Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) And TexMano1.Text = "Computadora") Then
 							If Operacion.CantoTruco = "Nada" And Operacion.QuienCantaTruco = "" Then
@@ -546,17 +546,17 @@ Partial Friend Class TrucoTec
 								Exit Sub
 							End If
 						End If
-					ElseIf Not Operacion.FnTerceraJugadorMejor(PosicionJugadorMano) And Operacion.CantoTruco = "Nada" And Operacion.QuienCantaTruco = "" And Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) <= 5 And Operacion.JugadorActivoPC <> "Los Dinosaurios" Then 
+					ElseIf Not Operacion.FnTerceraJugadorMejor(Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano))) And Operacion.CantoTruco = "Nada" And Operacion.QuienCantaTruco = "" And Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) <= 5 And Operacion.JugadorActivoPC <> "Los Dinosaurios" Then 
 						Call SubCantoSoloTruco()
 						If Operacion.CancelarTruco Or Operacion.FinJuego Then
 							Exit Sub
 						End If
-					ElseIf Not Operacion.FnTerceraJugadorMejor(PosicionJugadorMano) And Operacion.CantoTruco = "Truco" And Operacion.QuienCantaTruco = "Computadora" And Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) <= 4 And Operacion.JugadorActivoPC <> "Los Dinosaurios" Then 
+					ElseIf Not Operacion.FnTerceraJugadorMejor(Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano))) And Operacion.CantoTruco = "Truco" And Operacion.QuienCantaTruco = "Computadora" And Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) <= 4 And Operacion.JugadorActivoPC <> "Los Dinosaurios" Then 
 						Call SubCantoSoloRetruco()
 						If Operacion.CancelarTruco Or Operacion.FinJuego Then
 							Exit Sub
 						End If
-					ElseIf Not Operacion.FnTerceraJugadorMejor(PosicionJugadorMano) And Operacion.CantoTruco = "Re-Truco" And Operacion.QuienCantaTruco = "Computadora" And Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) <= 2 And Operacion.JugadorActivoPC <> "Los Dinosaurios" And Operacion.JugadorActivoPC <> "El Abuelo" Then 
+					ElseIf Not Operacion.FnTerceraJugadorMejor(Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano))) And Operacion.CantoTruco = "Re-Truco" And Operacion.QuienCantaTruco = "Computadora" And Operacion.ValoresCartas(Operacion.CartasRepartidas(PosicionJugadorMano)) <= 2 And Operacion.JugadorActivoPC <> "Los Dinosaurios" And Operacion.JugadorActivoPC <> "El Abuelo" Then 
 						Call SubCantoSoloVale4()
 						If Operacion.CancelarTruco Or Operacion.FinJuego Then
 							Exit Sub

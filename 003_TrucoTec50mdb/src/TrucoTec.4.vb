@@ -86,7 +86,7 @@ Partial Class TrucoTec
             FrmFinJuegos.ShowDialog()
         End If
         ' Reached only after the end dialog has been closed.
-        WebPublicidad.Navigate("http://www.publicidad.example/propaganda2.htm")
+        WebPublicidad.Navigate("http://www.juegos.example/propaganda2.htm")
     End Sub
     ''' <summary>
     ''' Shows Carta 0 to 2 in one row at the height given to the fondo cards. SubCartasBajas uses 37
@@ -209,7 +209,7 @@ Partial Class TrucoTec
                 ' The local player won the first hand and so leads the second. The remote is only
                 ' sent the winner's name.
                 TexMano1.Text = JugadorActivo
-                Comentario = "GanadorMano1" & JugadorActivo
+                Comentario = "GanadorMano1" & JugadorActivo & Space(30 - JugadorActivo.Length)
                 SubEnviarRemoto(Comentario)
                 NumeroMano = 2
                 If NumeroCartaMano1JugadaJugador = 1 Then
@@ -344,7 +344,7 @@ Partial Class TrucoTec
                     End If
                 Else
                     NumeroMano = 3
-                    SubEnviarRemoto("GanadorMano2" & JugadorActivo)
+                    SubEnviarRemoto("GanadorMano2" & JugadorActivo & Space(30 - JugadorActivo.Length))
                     If (NumeroCartaMano1JugadaJugador = 1 And NumeroCartaMano2JugadaJugador = 2) Or (NumeroCartaMano1JugadaJugador = 2 And NumeroCartaMano2JugadaJugador = 1) Then
                         BtnCarta(3).Enabled = True
                         Carta(CartasRepartidas(3)).Cursor = Cursors.Hand

@@ -158,9 +158,9 @@ Partial Friend Class TrucoTec
     ''' </summary>
     Private Sub SubJugarCartaMano1()
         Select Case CartaSeleccionadaIzq
-            Case 3210
+            Case 214
                 Operacion.NumeroCartaMano1JugadaJugador = 1
-            Case 4755
+            Case 317
                 Operacion.NumeroCartaMano1JugadaJugador = 2
             Case Else
                 Operacion.NumeroCartaMano1JugadaJugador = 3
@@ -175,9 +175,9 @@ Partial Friend Class TrucoTec
     End Sub
     Private Sub SubJugarCartaMano2()
         Select Case CartaSeleccionadaIzq
-            Case 3210
+            Case 214
                 Operacion.NumeroCartaMano2JugadaJugador = 1
-            Case 4755
+            Case 317
                 Operacion.NumeroCartaMano2JugadaJugador = 2
             Case Else
                 Operacion.NumeroCartaMano2JugadaJugador = 3
@@ -187,9 +187,9 @@ Partial Friend Class TrucoTec
     End Sub
     Private Sub SubJugarCartaMano3()
         Select Case CartaSeleccionadaIzq
-            Case 3210
+            Case 214
                 Operacion.NumeroCartaMano3JugadaJugador = 1
-            Case 4755
+            Case 317
                 Operacion.NumeroCartaMano3JugadaJugador = 2
             Case Else
                 Operacion.NumeroCartaMano3JugadaJugador = 3

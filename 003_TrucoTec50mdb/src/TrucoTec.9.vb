@@ -782,11 +782,11 @@ Partial Class TrucoTec
 
                 ElseIf Microsoft.VisualBasic.Left(DatoObtenido, 15) = "MintioTantoFlor" Then
                     NoActivarCartasPorTantoOFlor = False
-                    ' Same plus-100 layout as the tanto check. The value said is at 20-22, the
-                    ' real value at 27-29, and the points run from character 37. Short keeps a
+                    ' Same plus-100 layout as the tanto check. The value said is at 21-23, the
+                    ' real value at 28-30, and the points run from character 37. Short keeps a
                     ' field below 100 from overflowing when 100 is taken off.
-                    ValorFlorJugadorDicho = CShort(Mid(DatoObtenido, 20, 3)) - 100
-                    ValorFlorJugadorLocal = CShort(Mid(DatoObtenido, 27, 3)) - 100
+                    ValorFlorJugadorDicho = CShort(Mid(DatoObtenido, 21, 3)) - 100
+                    ValorFlorJugadorLocal = CShort(Mid(DatoObtenido, 28, 3)) - 100
                     SubLlamarMensaje("Búscate a otro!! " & Trim(EqtPC.Text) & " se equivocó en la flor: Tiene " & ValorFlorJugadorDicho & " puntos, en vez de " & ValorFlorJugadorLocal & " puntos!!" & Chr(13) & Chr(10) & "Ganaste los puntos jugados por el tanto de la flor mas 5 puntos mas.", "E")
                     TexJugador.Text = Str(Val(TexJugador.Text) + Val(Microsoft.VisualBasic.Right(DatoObtenido, Len(DatoObtenido) - 36)))
 

@@ -73,10 +73,6 @@ Friend Partial Class TrucoTec
     ''' </summary>
     Dim DiferenciaA, DiferenciaB, DiferenciaC As Integer 'en X, para saber si se clickeo alguna de las 3 primeras cartas
 
-    ''' <summary>
-    ''' Starts False, so card dragging is on until something sets this.
-    ''' </summary>
-    Dim DesactivarArrastrarCarta As Boolean
 
     ' === Constantes de comunicacion de canto in canto y de fin de juego en el chat.
 

@@ -52,7 +52,7 @@ Partial Friend Class TrucoTec
         Else
             cart.Left = cart.Left + CType(((421 - DistanciaX) / 30), Single)
             cart.Top = cart.Top + CType(((226 - DistanciaY) / 30), Single)
-            If 420 > cart.Left And cart.Left > 400 And 250 > cart.Top And cart.Top > 200 Then
+            If 422 > cart.Left And cart.Left > 400 And 250 > cart.Top And cart.Top > 200 Then
                 TiempoCarta.Enabled = False
                 cart.Left = 421
                 cart.Top = 226

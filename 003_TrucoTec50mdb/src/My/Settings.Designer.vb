@@ -54,6 +54,16 @@ Namespace My
                 Return CType(Me("TrucoTecConnectionString"),String)
             End Get
         End Property
+
+        '''<summary>The web site that holds versionsoftwareactual.txt, read by the update check.</summary>
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://www.juegosdecartas.example")>  _
+        Public ReadOnly Property SitioActualizacion() As String
+            Get
+                Return CType(Me("SitioActualizacion"),String)
+            End Get
+        End Property
     End Class
 End Namespace
 
