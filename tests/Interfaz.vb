@@ -37,11 +37,18 @@ Public Module Interfaz
             If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not Atendidos.Contains(Dialogo) Then
                 Atendidos.Add(Dialogo)
                 AddHandler Dialogo.VisibleChanged, AddressOf Oculto
-                Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).FirstOrDefault
-                Vistos.Add(Dialogo.GetType.Name & If(Etiqueta Is Nothing, "", ": " & Etiqueta.Text))
+                ' The message: the dialog's label, or the text of an error box.
+                Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).Concat(Dialogo.Controls.Find("EqtMensaje", True)).FirstOrDefault
+                Dim Caja = Dialogo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                Dim Texto = If(Etiqueta IsNot Nothing, Etiqueta.Text, If(Caja IsNot Nothing, CStr(Caja.GetValue(Dialogo)), ""))
+                Vistos.Add(Dialogo.GetType.Name & If(Texto = "", "", ": " & Texto))
                 ' Answered after this tick returns: a timer does not tick again while its handler runs.
                 ' An error box (MessageBox) is only recorded and closed; the queue answers the program's dialogs.
-                Dim Respuesta As Action(Of Form) = Sub(d) d.Close()
+                ' A dialog is closed; an error box or question answers its last button (No, Cancel or OK).
+                Dim Respuesta As Action(Of Form) = Sub(d)
+                                                       Dim Botones = d.Controls.OfType(Of Button).ToList
+                                                       If d.GetType.Name = "MessageBoxForm" And Botones.Count > 0 Then Disparar(Botones.Last, "OnClick", EventArgs.Empty) Else d.Close()
+                                                   End Sub
                 If PorTipo.ContainsKey(Dialogo.GetType.Name) Then
                     Respuesta = PorTipo(Dialogo.GetType.Name)
                 ElseIf Respuestas.Count > 0 And Dialogo.GetType.Name <> "MessageBoxForm" Then
@@ -80,10 +87,25 @@ Public Module Interfaz
         If Fallo IsNot Nothing Then Throw New Exception(Fallo.Message, Fallo)
     End Sub
 
+    ''' <summary>Raises one of a control's events through its protected On... method, as a user's input does.</summary>
+    Public Sub Disparar(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
+        GetType(Control).GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {Args})
+    End Sub
+
     ''' <summary>Moves the mouse over a control, as its MouseMove handlers see it.</summary>
     Public Sub Mover(ByVal Control As Control)
-        GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0)})
+        Disparar(Control, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
     End Sub
+
+    ''' <summary>Lets the forms' thread work until Condicion holds, for at most ten seconds.</summary>
+    Public Function Esperar(ByVal Condicion As Func(Of Boolean)) As Boolean
+        Dim Limite = Date.Now.AddSeconds(10)
+        Do Until Condicion() Or Date.Now > Limite
+            Application.DoEvents()
+            Thread.Sleep(10)
+        Loop
+        Return Condicion()
+    End Function
 
     ''' <summary>Answers the next dialog by clicking the named button.</summary>
     Public Sub Pulsar(ByVal Boton As String)

@@ -66,7 +66,8 @@ Public Class TrucoTecTests
                      Assert.True(F.WebPublicidad.Visible And F.TiempoPublicidad.Enabled)
                  End Sub)
         ' The kernel32 calls of the licence check fail here and show the program's own error box.
-        Assert.Equal({"MessageBoxForm", "Jugador"}, Arranque.Take(2))
+        Assert.StartsWith("MessageBoxForm: kernel32", Arranque(0))
+        Assert.Equal("Jugador", Arranque(1))
     End Sub
 
     <Fact>
@@ -131,7 +132,8 @@ Public Class TrucoTecTests
         Dim F = Iniciar()
         Ejecutar(Sub()
                      TrucoDeLaComputadora(F, "BtnReCanto")
-                     Assert.NotEqual(Operacion.Nada, Operacion.CantoTruco)
+                     ' The computer answers the re-truco: wanted, or refused for the player's two points.
+                     Assert.True(Operacion.CantoTruco = Operacion.ReTruco Or Val(F.TexJugador.Text) >= 2, Operacion.CantoTruco & F.TexJugador.Text)
                  End Sub)
     End Sub
 
@@ -142,6 +144,221 @@ Public Class TrucoTecTests
                      TrucoDeLaComputadora(F, "BtnPrimeroTanto")
                      Assert.True(Operacion.CantoTantoPrimeroJugador)
                      Assert.True(F.BtnEnvido.Enabled And F.BtnRealEnvido.Enabled And F.BtnFaltaEnvido.Enabled)
+                 End Sub)
+    End Sub
+
+    Private Shared Sub Escribir(ByVal F As TrucoTec, ByVal Comando As String)
+        F.TexCanto.Text = Comando
+        Disparar(F.TexCanto, "OnKeyPress", New KeyPressEventArgs(ChrW(13)))
+    End Sub
+
+    Private Shared Function Consultar(ByVal Sql As String) As DataTable
+        Operacion.SubAbrirTblBD(Sql)
+        Return Operacion.TTbl
+    End Function
+
+    ''' <summary>A free port below 32768: the program keeps ports in a Short.</summary>
+    Private Shared Function PuertoLibre() As Integer
+        For PuertoLibre = 20000 + CInt(Rnd() * 10000) To 32767
+            Try
+                Dim Puerto = New Net.Sockets.TcpListener(Net.IPAddress.Any, PuertoLibre)
+                Puerto.Start()
+                Puerto.Stop()
+                Exit Function
+            Catch ex As Net.Sockets.SocketException
+            End Try
+        Next
+    End Function
+
+    <Fact>
+    Public Sub UnaCartaArrastradaCuentaSuLugarEnLaMano()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     NuevoJuego(F, 2, F.MenuComienzoJugador)
+                     Dim Segunda = F.Carta(Operacion.CartasRepartidas(2))
+                     Assert.Equal(317, Segunda.Left)
+                     Disparar(Segunda, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5, 5, 0))
+                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5 + 250 - 317, 5 + 55 - 226, 0))
+                     Disparar(Segunda, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                     Assert.Equal(2, Operacion.NumeroCartaMano1JugadaJugador)
+                     Assert.Equal(Operacion.ValoresCartas(Operacion.CartasRepartidas(2)), Operacion.ValorCartaMano1JugadaJugador)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TresCartasPorBotonTerminanLaRonda()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     NuevoJuego(F, 0, F.MenuComienzoJugador)
+                     For Boton As Short = 1 To 3
+                         If F.BtnCarta(Boton).Enabled Then Disparar(F.BtnCarta(Boton), "OnClick", EventArgs.Empty)
+                     Next
+                     Assert.True(Vistos.Any(Function(v) v.StartsWith("FinRonda") Or v.StartsWith("FinJuegos")), String.Join(" / ", Vistos))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub IrAlMazoDaLosPuntosALaComputadora()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     NuevoJuego(F, 1, F.MenuComienzoJugador)
+                     F.BtnMazo.PerformClick()
+                     Assert.InRange(CInt(Val(F.TexComputadora.Text)), 1, 2)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LosComandosEscritosSiguenALosMenus()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     F.MenuSonidoCartaNo.PerformClick()
+                     Escribir(F, "sonido carta")
+                     Assert.True(F.MenuSonidoCartaSi.Checked)
+                     Escribir(F, "sonido carta")
+                     Assert.True(F.MenuSonidoCartaNo.Checked)
+                     Escribir(F, "30")
+                     Assert.True(F.MenuPuntaje30.Checked)
+                     Escribir(F, "15")
+                     Assert.True(F.MenuPuntaje15.Checked)
+                     NuevoJuego(F, 2, F.MenuComienzoJugador)
+                     Vistos.Clear()
+                     Escribir(F, "30")
+                     Assert.True(F.MenuPuntaje15.Checked)
+                     Escribir(F, "palabra desconocida")
+                     Assert.Equal(2, Vistos.Count)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaPublicidadCubreElJuegoSoloFueraDeSuPagina()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     Dim Ancho = F.WebPublicidad.Width
+                     Operacion.GlbPublicidad = True
+                     Mover(F)
+                     Assert.Equal(Ancho, F.WebPublicidad.Width)
+                     F.WebPublicidad.Navigate("http://otra.example/")
+                     Mover(F)
+                     Assert.NotEqual(Ancho, F.WebPublicidad.Width)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SinFondoNingunaVentanaLoConserva()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     F.MenuFondoFoco.PerformClick()
+                     Assert.NotNull(Operacion.FrmActualizacion.BackgroundImage)
+                     Assert.Equal(2, CInt(Consultar("SELECT * FROM Configuracion").Rows(0)("Skin")))
+                     F.MenuFondoSin.PerformClick()
+                     Assert.Null(F.BackgroundImage)
+                     Assert.Null(Operacion.FrmActualizacion.BackgroundImage)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaVozPropiaSeGrabaComoWav()
+        Dim F = Iniciar()
+        Dim Archivo = IO.Path.Combine(Application.StartupPath, "Sonido", "Mentira.wav")
+        Ejecutar(Sub()
+                     Respuestas.Enqueue(Sub(d)
+                                            Dim Dialogo = CType(d, ConfiguracionVoz)
+                                            Dialogo.OpnConfiguracion.Checked = True
+                                            Dialogo.OpnMentira.Checked = True
+                                            Dialogo.BtnGrabar.PerformClick()
+                                            Threading.Thread.Sleep(500)
+                                            Dialogo.BtnDetener.PerformClick()
+                                            Dialogo.Close()
+                                        End Sub)
+                     F.MenuVozConfiguracion.PerformClick()
+                 End Sub)
+        Dim Datos = IO.File.ReadAllBytes(Archivo)
+        Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(Datos, 0, 4))
+        Assert.InRange(BitConverter.ToInt32(Datos, 40), 11025 \ 2, 11025)
+        Ejecutar(Sub() Assert.False(Operacion.SonidoPorDefecto))
+    End Sub
+
+    ''' <summary>Serves Version (none: no server) as versionsoftwareactual.txt here, and runs the manual check of Boton.</summary>
+    Private Shared Function Actualizar(ByVal F As TrucoTec, ByVal Version As String, ByVal Boton As String) As Boolean
+        Dim Carpeta = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath, IO.Path.GetRandomFileName)).FullName
+        Dim Modelo = IO.Path.Combine(Application.StartupPath, "..", "..", "..", "..", "..", "stubs", "SitioActualizacion", "versionsoftwareactual.txt")
+        IO.File.WriteAllText(IO.Path.Combine(Carpeta, "versionsoftwareactual.txt"), IO.File.ReadAllText(Modelo).Replace("2011.500", Version))
+        Dim Numero = PuertoLibre()
+        Dim Servidor = If(Version = "", Nothing, Process.Start(New ProcessStartInfo("python3", "-m http.server " & Numero & " --bind 127.0.0.1") With {.WorkingDirectory = Carpeta, .UseShellExecute = False, .RedirectStandardError = True}))
+        Try
+            If Servidor IsNot Nothing Then
+                Esperar(Function()
+                            Try
+                                Call New Net.Sockets.TcpClient("127.0.0.1", Numero).Close()
+                                Return True
+                            Catch
+                                Return False
+                            End Try
+                        End Function)
+            End If
+            Dim Antes = Consultar("SELECT * FROM Configuracion").Rows(0)("FechaActualizacion").ToString
+            TrucoTec50mdb.My.Settings.Item("SitioActualizacion") = "http://127.0.0.1:" & Numero
+            Respuestas.Enqueue(Sub(d)
+                                   CType(d.Controls.Find(Boton, True)(0), Button).PerformClick()
+                                   d.Close()
+                               End Sub)
+            F.MenuActualizacion.PerformClick()
+            Return Consultar("SELECT * FROM Configuracion").Rows(0)("FechaActualizacion").ToString <> Antes
+        Finally
+            If Servidor IsNot Nothing Then Servidor.Kill()
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub LaActualizacionSeConsultaEnElSitio()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     Dim Tabla = Consultar("SELECT * FROM Configuracion")
+                     Tabla.Rows(0)("FechaActualizacion") = DBNull.Value
+                     Operacion.BDTbl.Update(Tabla)
+                     Assert.False(Actualizar(F, "", "BtnVersion"))
+                     Assert.StartsWith("MessageBoxForm: No hay información disponible", Vistos(1))
+                     Vistos.Clear()
+                     Assert.True(Actualizar(F, "9999.999", "BtnVersion"))
+                     Assert.StartsWith("MessageBoxForm: En la actualidad se encuentra disponible al menos una actualización de versión", Vistos(1))
+                     Assert.Equal(Today, CDate(Consultar("SELECT * FROM Configuracion").Rows(0)("FechaActualizacion")))
+                     Vistos.Clear()
+                     Actualizar(F, "0000.000", "BtnSoftware")
+                     Assert.DoesNotContain("disponible al menos", Vistos(1))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub JuegoRemotoConectaYConversa()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     Dim Numero = PuertoLibre()
+                     F.MenuConexion.PerformClick()
+                     F.OpnServidor.Checked = True
+                     F.TexPuerto.Text = CStr(Numero)
+                     Assert.True(F.BtnAbrir.Enabled)
+                     Disparar(F.BtnAbrir, "OnClick", EventArgs.Empty)
+                     Assert.True(F.EqtEstadoConexion.Text = "Estado: Puerto abierto..", String.Join(" / ", Vistos))
+                     Dim Recibido As New List(Of String)
+                     Dim Par As New AxMSWinsockLib.AxWinsock With {.RemoteHost = "127.0.0.1", .RemotePort = Numero}
+                     AddHandler Par.DataArrival, Sub(s, e)
+                                                     Dim Dato As Object = Nothing
+                                                     Par.GetData(Dato)
+                                                     Recibido.Add(CStr(Dato))
+                                                 End Sub
+                     Par.Connect()
+                     Assert.True(Esperar(Function() Operacion.Conexion), F.EqtEstadoConexion.Text & String.Join(" / ", Vistos))
+                     Assert.Equal("Estado: ¡CONECTADO!", F.EqtEstadoConexion.Text)
+                     Par.SendData("ChatBeto:¿jugamos?")
+                     Assert.True(Esperar(Function() F.ListaChat.Text.Contains("Beto:¿jugamos?")))
+                     F.TexChat.Text = "sí, ya"
+                     Disparar(F.BtnChat, "OnClick", EventArgs.Empty)
+                     Assert.True(Esperar(Function() Recibido.Contains("ChatAna:sí, ya")))
+                     Disparar(F.BtnCerrarPuerto, "OnClick", EventArgs.Empty)
+                     Assert.True(Esperar(Function() Recibido.Contains("CierreConexion")))
+                     Assert.False(Operacion.Conexion)
+                     Par.Close()
                  End Sub)
     End Sub
 End Class
