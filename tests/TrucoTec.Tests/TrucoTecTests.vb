@@ -28,7 +28,7 @@ Public Class TrucoTecTests
         End If
         Ejecutar(Sub()
                      ' A game left open by another test is ended first.
-                     If F_EnJuego() Then
+                     If Forma.MenuFinJuego.Enabled Then
                          Pulsar("BtnSi")
                          Forma.MenuFinJuego.PerformClick()
                      End If
@@ -37,10 +37,6 @@ Public Class TrucoTecTests
                      Vistos.Clear()
                  End Sub)
         Return Forma
-    End Function
-
-    Private Shared Function F_EnJuego() As Boolean
-        Return Forma.MenuFinJuego.Enabled
     End Function
 
     ''' <summary>Starts a game against the opponent chosen in the dialog (0 Dinosaurio, 1 Abuelo, 2 Bulldog).</summary>
