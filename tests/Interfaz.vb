@@ -89,7 +89,7 @@ Public Module Interfaz
 
     ''' <summary>Raises one of a control's events through its protected On... method, as a user's input does.</summary>
     Public Sub Disparar(ByVal Control As Control, ByVal Metodo As String, ByVal Args As EventArgs)
-        GetType(Control).GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {Args})
+        Control.GetType.GetMethod(Metodo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Control, {Args})
     End Sub
 
     ''' <summary>Moves the mouse over a control, as its MouseMove handlers see it.</summary>

@@ -40,11 +40,12 @@ Public Class RenraNexTests
     End Function
 
     ''' <summary>Starts a game and deals hands, from seed 1 on, until Condicion holds after the deal.</summary>
-    Private Shared Sub RepartirHasta(ByVal F As RenraNex, ByVal Condicion As Func(Of Boolean))
+    Private Shared Sub RepartirHasta(ByVal F As RenraNex, ByVal Condicion As Func(Of Boolean), Optional ByVal Credito As String = Nothing)
         F.MenuNuevo.PerformClick()
         For Semilla As Integer = 1 To 500
             Rnd(-1) : Randomize(Semilla)
             If F.CartaFondo.Visible AndAlso Not F.BtnApostar.Enabled Then F.MenuNuevo.PerformClick()
+            If Credito IsNot Nothing Then F.TexCredito.Text = Credito
             F.BtnApostar.PerformClick()
             F.BtnApostar.PerformClick()
             F.BtnPedir.PerformClick()
@@ -170,6 +171,10 @@ Public Class RenraNexTests
                      F.BtnApuestaDoble.PerformClick()
                      Assert.Equal(8, Val(F.TexApuesta.Text))
                      Assert.Equal(Credito - 4, Val(F.TexCredito.Text))
+                     ' With the whole credit bet, 9 to 11 offers no double.
+                     RepartirHasta(F, Function() Val(F.TexPuntoJugador.Text) >= 9 And Val(F.TexPuntoJugador.Text) <= 11, "4")
+                     Assert.Equal(0, Val(F.TexCredito.Text))
+                     Assert.False(F.BtnApuestaDoble.Enabled)
                  End Sub)
     End Sub
 
@@ -187,7 +192,10 @@ Public Class RenraNexTests
                      Dim Antes = Val(F.TexPuntoJugadorPar.Text)
                      F.BtnPedir.PerformClick()
                      Assert.True(F.CartaJugada2(2).Visible)
-                     Assert.InRange(Val(F.TexPuntoJugadorPar.Text) - Antes, -9, 11)
+                     ' The total is the split card and the new one; an ace drops to 1 past 21.
+                     Dim Valor = Function(Campo As String) GetType(RenraNex).GetField(Campo, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(F)
+                     Dim Nueva = CType(Valor("ValoresCartas"), Integer())(CType(Valor("Cartas"), Integer())(CInt(Valor("NumeroCartaRepartida"))))
+                     Assert.Equal(If(Antes + Nueva > 21, Antes + Nueva - 10, Antes + Nueva), Val(F.TexPuntoJugadorPar.Text))
                  End Sub)
     End Sub
 
@@ -303,5 +311,60 @@ Public Class RenraNexTests
                  End Sub)
         ' The company and product come from the entry assembly, here the test runner.
         Assert.Equal(Application.CompanyName & " Versión " & Application.ProductVersion, Textos)
+    End Sub
+
+    <Fact>
+    Public Sub AyudaYEnlacesLleganAlVisorYAlNavegador()
+        ' There is no browser or mail client here: each link ends in its own error box. Mono's
+        ' help opens the viewer that MONO_HELP_VIEWER names, here a script that notes its file.
+        Dim Visor = IO.Path.GetTempFileName
+        IO.File.WriteAllText(Visor, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Visor & ".txt" & vbLf)
+        Shell("chmod +x " & Visor, AppWinStyle.Hide, True)
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Visor)
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     F.MenuAyuda.PerformClick()
+                     Assert.True(Esperar(Function() IO.File.Exists(Visor & ".txt")))
+                     Assert.EndsWith("Ayuda.chm", IO.File.ReadAllText(Visor & ".txt").Trim)
+                     Assert.Empty(Vistos)
+                     F.MenuTelteRix.PerformClick()
+                     Assert.Equal(1, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).Count)
+                     Pulsar("BtnNo")
+                     F.MenuDonacion.PerformClick()
+                     Assert.Equal(1, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).Count)
+                     Pulsar("BtnSi")
+                     F.MenuDonacion.PerformClick()
+                     Respuestas.Enqueue(Sub(d)
+                                            For Each Enlace In {"VnlURL", "VnlCFuenteMT", "VnlEmailTelteRix", "VnlEmailHotmail"}
+                                                Disparar(d.Controls.Find(Enlace, True)(0), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+                                            Next
+                                            d.Close()
+                                        End Sub)
+                     F.MenuAcerca.PerformClick()
+                     Assert.Equal(6, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).Count)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SalirTerminaElProgramaSinGuardar()
+        ' Salir ends the process, so this test runs itself again in a runner of its own.
+        If Environment.GetEnvironmentVariable("RENRANEX_SALIR") = "1" Then
+            Dim F = Iniciar()
+            Ejecutar(Sub()
+                         F.MenuNuevo.PerformClick()
+                         F.MenuSalir.PerformClick()
+                     End Sub)
+            Exit Sub
+        End If
+        Dim Inicio As New ProcessStartInfo("mono", "xunit.console.exe RenraNex.Tests.dll -noappdomain -method RenraNexTests.SalirTerminaElProgramaSinGuardar") With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Inicio.EnvironmentVariables("RENRANEX_SALIR") = "1"
+        Dim Antes = Consultar("SELECT * FROM Puntajes").Rows.Count
+        Dim Runner = Process.Start(Inicio)
+        Dim Salida = Runner.StandardOutput.ReadToEnd
+        Assert.True(Runner.WaitForExit(60000))
+        Assert.Equal(0, Runner.ExitCode)
+        Assert.Contains("Starting:", Salida)
+        Assert.DoesNotContain("Finished:", Salida)
+        Assert.Equal(Antes, Consultar("SELECT * FROM Puntajes").Rows.Count)
     End Sub
 End Class
