@@ -3,7 +3,9 @@ CREATE TABLE Configuracion (Id INTEGER PRIMARY KEY, Valor INTEGER NOT NULL, Nume
   SonidoPorDefecto BOOLEAN NOT NULL, [30Puntos] BOOLEAN NOT NULL, Multimedia BOOLEAN NOT NULL, Recuerdo BOOLEAN NOT NULL,
   ConFlor BOOLEAN NOT NULL, ActualizacionSoftware BOOLEAN NOT NULL, ActualizacionVersion BOOLEAN NOT NULL, FechaActualizacion DATETIME);
 INSERT INTO Configuracion VALUES (1, 0, 0, 0, 1, 0, 1, 0, 1, 0, 0, NULL);
-CREATE TABLE Jugador (Jugador TEXT COLLATE NOCASE PRIMARY KEY, NivelCanto SINGLE, NivelFaltaEnvido SINGLE);
+-- The two levels are ratios that are NaN (0 / 0) after a match without tantos; SQLite keeps a NaN
+-- only as text, a real NaN becomes NULL.
+CREATE TABLE Jugador (Jugador TEXT COLLATE NOCASE PRIMARY KEY, NivelCanto TEXT, NivelFaltaEnvido TEXT);
 -- A new player starts with no recorded lies.
 CREATE TRIGGER JugadorNuevo AFTER INSERT ON Jugador WHEN NEW.NivelCanto IS NULL
 BEGIN UPDATE Jugador SET NivelCanto = 0, NivelFaltaEnvido = 0 WHERE Jugador = NEW.Jugador; END;

@@ -33,36 +33,37 @@ Public Module Interfaz
     End Sub
 
     Private Sub Atender(ByVal sender As Object, ByVal e As EventArgs)
-        For Each Dialogo As Form In Application.OpenForms.Cast(Of Form).ToList
-            If Dialogo.Modal AndAlso Dialogo.Visible AndAlso Not Atendidos.Contains(Dialogo) Then
-                Atendidos.Add(Dialogo)
-                AddHandler Dialogo.VisibleChanged, AddressOf Oculto
-                ' The message: the dialog's label, or the text of an error box.
-                Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).Concat(Dialogo.Controls.Find("EqtMensaje", True)).FirstOrDefault
-                Dim Caja = Dialogo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-                Dim Texto = If(Etiqueta IsNot Nothing, Etiqueta.Text, If(Caja IsNot Nothing, CStr(Caja.GetValue(Dialogo)), ""))
-                Vistos.Add(Dialogo.GetType.Name & If(Texto = "", "", ": " & Texto))
-                ' Answered after this tick returns: a timer does not tick again while its handler runs.
-                ' An error box (MessageBox) is only recorded and closed; the queue answers the program's dialogs.
-                ' A dialog is closed; an error box or question answers its last button (No, Cancel or OK).
-                Dim Respuesta As Action(Of Form) = Sub(d)
-                                                       Dim Botones = d.Controls.OfType(Of Button).ToList
-                                                       If d.GetType.Name = "MessageBoxForm" And Botones.Count > 0 Then Disparar(Botones.Last, "OnClick", EventArgs.Empty) Else d.Close()
-                                                   End Sub
-                If PorTipo.ContainsKey(Dialogo.GetType.Name) Then
-                    Respuesta = PorTipo(Dialogo.GetType.Name)
-                ElseIf Respuestas.Count > 0 And Dialogo.GetType.Name <> "MessageBoxForm" Then
-                    Respuesta = Respuestas.Dequeue()
-                End If
-                Ancla.BeginInvoke(Sub()
-                                      Try
-                                          Respuesta(Dialogo)
-                                      Catch ex As Exception
-                                          Vistos.Add("Fallo: " & ex.Message)
-                                          Dialogo.Close()
-                                      End Try
-                                  End Sub)
+        ' An error box shown while a dialog loads is answered first, so the dialog is met loaded.
+        Dim Nuevos = Application.OpenForms.Cast(Of Form).Where(Function(d) d.Modal AndAlso d.Visible AndAlso Not Atendidos.Contains(d)).ToList
+        If Nuevos.Any(Function(d) d.GetType.Name = "MessageBoxForm") Then Nuevos.RemoveAll(Function(d) d.GetType.Name <> "MessageBoxForm")
+        For Each Dialogo As Form In Nuevos
+            Atendidos.Add(Dialogo)
+            AddHandler Dialogo.VisibleChanged, AddressOf Oculto
+            ' The message: the dialog's label, or the text of an error box.
+            Dim Etiqueta = Dialogo.Controls.Find("EtqMensaje", True).Concat(Dialogo.Controls.Find("EqtMensaje", True)).FirstOrDefault
+            Dim Caja = Dialogo.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+            Dim Texto = If(Etiqueta IsNot Nothing, Etiqueta.Text, If(Caja IsNot Nothing, CStr(Caja.GetValue(Dialogo)), ""))
+            Vistos.Add(Dialogo.GetType.Name & If(Texto = "", "", ": " & Texto))
+            ' Answered after this tick returns: a timer does not tick again while its handler runs.
+            ' An error box (MessageBox) is only recorded and closed; the queue answers the program's dialogs.
+            ' A dialog is closed; an error box or question answers its last button (No, Cancel or OK).
+            Dim Respuesta As Action(Of Form) = Sub(d)
+                                                   Dim Botones = d.Controls.OfType(Of Button).ToList
+                                                   If d.GetType.Name = "MessageBoxForm" And Botones.Count > 0 Then Disparar(Botones.Last, "OnClick", EventArgs.Empty) Else d.Close()
+                                               End Sub
+            If PorTipo.ContainsKey(Dialogo.GetType.Name) Then
+                Respuesta = PorTipo(Dialogo.GetType.Name)
+            ElseIf Respuestas.Count > 0 And Dialogo.GetType.Name <> "MessageBoxForm" Then
+                Respuesta = Respuestas.Dequeue()
             End If
+            Ancla.BeginInvoke(Sub()
+                                  Try
+                                      Respuesta(Dialogo)
+                                  Catch ex As Exception
+                                      Vistos.Add("Fallo: " & ex.Message)
+                                      Dialogo.Close()
+                                  End Try
+                              End Sub)
         Next
     End Sub
 
@@ -105,6 +106,18 @@ Public Module Interfaz
             Thread.Sleep(10)
         Loop
         Return Condicion()
+    End Function
+
+    ''' <summary>
+    ''' Mono's help opens the viewer that MONO_HELP_VIEWER names: here a script that writes the file
+    ''' it is given into the file whose name this returns.
+    ''' </summary>
+    Public Function VisorDeAyuda() As String
+        Dim Visor = IO.Path.GetTempFileName
+        IO.File.WriteAllText(Visor, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Visor & ".txt" & vbLf)
+        Shell("chmod +x " & Visor, AppWinStyle.Hide, True)
+        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Visor)
+        Return Visor & ".txt"
     End Function
 
     ''' <summary>Answers the next dialog by clicking the named button.</summary>

@@ -68,7 +68,8 @@ Friend Class Tanto
         End If
     End Sub
 
-    Private Sub Tanto_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub Tanto_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed, Me.FormClosing
+        ' Hiding the dialog (Visible = False) ends it with FormClosing alone, so both reset it.
         SubDesactivarBtnTanto()
         ' Resets the height so the number row is hidden again.
         Me.Height = 203
@@ -493,9 +494,9 @@ Friend Class Tanto
         Else
             Mensaje = " puntos?"
         End If
-        ' The confirmation depends on the position of this menu item (index 2, sub-item 4).
+        ' The confirmation depends on the position of "Confirmar tanto/flor" (index 2, sub-item 7).
         ' Reordering the main menu changes which item is read.
-        If TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(4).Checked Then
+        If TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(7).Checked Then
             Texto = "¿Seguro? ¿Tienes " & sender.ToString.Substring(sender.ToString.Length - 1) & Mensaje
             If FnLlamarPregunta(Texto) Then SubQuienGana(sender.ToString.Substring(sender.ToString.Length - 1))
         Else
@@ -504,7 +505,7 @@ Friend Class Tanto
     End Sub
     Private Sub BtnNumeroTanto20_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNumeroTanto20.Click, BtnNumeroTanto21.Click, BtnNumeroTanto22.Click, BtnNumeroTanto23.Click, BtnNumeroTanto24.Click, BtnNumeroTanto25.Click, BtnNumeroTanto26.Click, BtnNumeroTanto27.Click, BtnNumeroTanto28.Click
         Dim Texto As String
-        If TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(4).Checked Then
+        If TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(7).Checked Then
             ' Two-digit buttons: the last two characters of the button's Text are the points, e.g.
             ' "...Text: 27" gives "27".
             Texto = "¿Seguro? ¿Tienes " & sender.ToString.Substring(sender.ToString.Length - 2) & " puntos?"
@@ -515,7 +516,7 @@ Friend Class Tanto
     End Sub
     Private Sub BtnNumeroTanto29_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNumeroTanto29.Click, BtnNumeroTanto30.Click, BtnNumeroTanto31.Click, BtnNumeroTanto32.Click, BtnNumeroTanto33.Click
         Dim Texto As String
-        If TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(4).Checked Then
+        If TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(7).Checked Then
             ' Same two-character rule as the 20–28 group. A Text shorter than two characters would
             ' make Substring throw.
             Texto = "¿Seguro? ¿Tienes " & sender.ToString.Substring(sender.ToString.Length - 2) & " puntos?"

@@ -17,7 +17,7 @@ Friend Class TantoRemoto
         End If
         ' The menu entry is found by position, so reordering the main menu changes which option
         ' asks for confirmation.
-        If My.Forms.TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(4).Checked = True Then
+        If My.Forms.TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(7).Checked = True Then
             Respuesta = "¿Seguro? ¿Tienes " + CType(sender, Button).Text + SoN
             If FnLlamarPregunta(Respuesta) = True Then
                 SubEvaluacionTanto(CType(sender, Button).Text)
@@ -31,7 +31,7 @@ Friend Class TantoRemoto
         Dim Respuesta As String
 
         Call SubMensajeSonoro("menu")
-        If My.Forms.TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(4).Checked = True Then
+        If My.Forms.TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(7).Checked = True Then
             Respuesta = "¿Seguro? ¿Tienes " + CType(sender, Button).Text + " puntos?"
             If FnLlamarPregunta(Respuesta) = True Then
                 SubEvaluacionTanto(CType(sender, Button).Text)
@@ -45,7 +45,7 @@ Friend Class TantoRemoto
         Dim Respuesta As String
 
         Call SubMensajeSonoro("menu")
-        If My.Forms.TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(4).Checked = True Then
+        If My.Forms.TrucoTec.MainMenu1.MenuItems.Item(2).MenuItems.Item(7).Checked = True Then
             Respuesta = "¿Seguro? ¿Tienes " + CType(sender, Button).Text + " puntos?"
             If FnLlamarPregunta(Respuesta) = True Then
                 SubEvaluacionTanto(CType(sender, Button).Text)

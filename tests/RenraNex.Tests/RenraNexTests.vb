@@ -315,17 +315,13 @@ Public Class RenraNexTests
 
     <Fact>
     Public Sub AyudaYEnlacesLleganAlVisorYAlNavegador()
-        ' There is no browser or mail client here: each link ends in its own error box. Mono's
-        ' help opens the viewer that MONO_HELP_VIEWER names, here a script that notes its file.
-        Dim Visor = IO.Path.GetTempFileName
-        IO.File.WriteAllText(Visor, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Visor & ".txt" & vbLf)
-        Shell("chmod +x " & Visor, AppWinStyle.Hide, True)
-        Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Visor)
+        ' There is no browser or mail client here: each link ends in its own error box.
+        Dim Visto = VisorDeAyuda()
         Dim F = Iniciar()
         Ejecutar(Sub()
                      F.MenuAyuda.PerformClick()
-                     Assert.True(Esperar(Function() IO.File.Exists(Visor & ".txt")))
-                     Assert.EndsWith("Ayuda.chm", IO.File.ReadAllText(Visor & ".txt").Trim)
+                     Assert.True(Esperar(Function() IO.File.Exists(Visto)))
+                     Assert.EndsWith("Ayuda.chm", IO.File.ReadAllText(Visto).Trim)
                      Assert.Empty(Vistos)
                      F.MenuTelteRix.PerformClick()
                      Assert.Equal(1, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).Count)

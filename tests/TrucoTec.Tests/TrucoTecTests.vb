@@ -357,4 +357,249 @@ Public Class TrucoTecTests
                      Par.Close()
                  End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ActivarGuardaLaClaveYSigueEnEvaluacion()
+        Dim F = Iniciar()
+        Dim Codigo As String = "", SinClave As Boolean
+        Ejecutar(Sub()
+                     Respuestas.Enqueue(Sub(d)
+                                            Dim Dialogo = CType(d, Activar)
+                                            Codigo = Dialogo.TexCodigo.Text
+                                            Dialogo.TexVersion.Text = ""
+                                            SinClave = Not Dialogo.BtnRegistrar.Enabled
+                                            Dialogo.TexVersion.Text = "51234"
+                                            ' The warning is answered with OK, its first button.
+                                            PorTipo("MessageBoxForm") = Sub(m) Disparar(m.Controls.OfType(Of Button).First, "OnClick", EventArgs.Empty)
+                                            Disparar(Dialogo.BtnRegistrar, "OnClick", EventArgs.Empty)
+                                            PorTipo.Remove("MessageBoxForm")
+                                            Assert.True(Dialogo.Visible)
+                                            Disparar(Dialogo.BtnSalir, "OnClick", EventArgs.Empty)
+                                        End Sub)
+                     F.MenuActivacion.PerformClick()
+                     Assert.True(SinClave, String.Join("|", Vistos))
+                     Assert.Matches("^ ?-?[0-9]+[2589]$", Codigo)
+                     Assert.Equal(51234, CInt(Consultar("SELECT * FROM Configuracion").Rows(0)("Valor")))
+                     Assert.Equal("51229", GetSetting("Cotru50", "Clave", "Serie"))
+                     Assert.Equal(Operacion.Evaluacion, Operacion.EstadoSoftware)
+                     Assert.EndsWith("Estado de software : """ & Operacion.Evaluacion & """", F.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LaPublicidadSaleCadaTresMinutosYEsperaCincoSegundos()
+        Dim F = Iniciar()
+        Dim Espera As String = "", Cerrado As Boolean, Ampliada As Integer
+        Ejecutar(Sub()
+                     Assert.Equal(180000, F.TiempoPublicidad.Interval)
+                     Respuestas.Enqueue(Sub(d)
+                                            Dim Dialogo = CType(d, Publicidad)
+                                            Espera = Dialogo.EtqEspera.Text
+                                            Cerrado = Not Dialogo.BtnTTVolver.Enabled
+                                            Esperar(Function() Dialogo.BtnTTVolver.Enabled)
+                                            Operacion.GlbPublicidad = True
+                                            Dialogo.WebPublicidad.Navigate("http://otra.example/")
+                                            Mover(Dialogo)
+                                            Ampliada = Dialogo.Height
+                                            Disparar(Dialogo.BtnTTVolver, "OnClick", EventArgs.Empty)
+                                        End Sub)
+                     GetType(Timer).GetMethod("OnTick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TiempoPublicidad, {EventArgs.Empty})
+                     Assert.Equal("5 segundos", Espera)
+                     Assert.True(Cerrado)
+                     Assert.Equal(600, Ampliada)
+                     Assert.Equal(253, Operacion.FrmPublicidad.Height)
+                     Assert.True(F.TiempoPublicidad.Enabled And F.Temporizador.Enabled)
+                     Assert.False(Operacion.GlbPublicidad)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ElTantoCorrectoDelManoRemotoEsperaCincoSegundos()
+        Dim F = Iniciar()
+        Dim Apagado As Boolean, Encendido As Boolean
+        Ejecutar(Sub()
+                     Respuestas.Enqueue(Sub(d)
+                                            Dim Dialogo = CType(d, Mensaje)
+                                            Apagado = Not Dialogo.BtnAceptar.Enabled
+                                            Encendido = Esperar(Function() Dialogo.BtnAceptar.Enabled)
+                                            Disparar(Dialogo.BtnAceptar, "OnClick", EventArgs.Empty)
+                                        End Sub)
+                     Operacion.Conexion = True
+                     Operacion.QuienEsMano = F.EqtPC.Text
+                     Operacion.SubLlamarMensaje(Operacion.CmtTantoCorrecto, Operacion.I)
+                     Operacion.Conexion = False
+                 End Sub)
+        Assert.True(Apagado And Encendido)
+    End Sub
+
+    <Fact>
+    Public Sub RestablecerDevuelveLasVocesDeFabrica()
+        Dim F = Iniciar()
+        Dim Archivo = IO.Path.Combine(Application.StartupPath, "Sonido", "Truco.wav")
+        IO.File.WriteAllText(Archivo, "otra voz")
+        Dim SinLlamada As Boolean
+        Ejecutar(Sub()
+                     Respuestas.Enqueue(Sub(d)
+                                            Dim Dialogo = CType(d, ConfiguracionVoz)
+                                            Dialogo.OpnConfiguracion.Checked = True
+                                            SinLlamada = Not Dialogo.BtnGrabar.Enabled
+                                            Disparar(Dialogo.BtnRestablecer, "OnClick", EventArgs.Empty)
+                                            Dialogo.Close()
+                                        End Sub)
+                     F.MenuVozConfiguracion.PerformClick()
+                 End Sub)
+        Assert.True(SinLlamada)
+        Assert.Contains("Mensaje: Los archivos ""wav"" se han restablecido.", Vistos)
+        Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(Application.StartupPath, "Truco.wav")), IO.File.ReadAllBytes(Archivo))
+    End Sub
+
+    <Fact>
+    Public Sub AyudaYEnlacesLleganAlVisorYAlNavegador()
+        ' There is no browser or mail client here: each link ends in its own error box.
+        Dim Visto = VisorDeAyuda()
+        Dim F = Iniciar()
+        Dim Clic = Sub(d As Form, Enlace As String) Disparar(d.Controls.Find(Enlace, True)(0), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+        Ejecutar(Sub()
+                     F.MenuAyuda.PerformClick()
+                     Assert.True(Esperar(Function() IO.File.Exists(Visto)))
+                     Assert.EndsWith("Ayuda.chm", IO.File.ReadAllText(Visto).Trim)
+                     F.MenuTelteRix.PerformClick()
+                     F.MenuMasVersiones.PerformClick()
+                     Respuestas.Enqueue(Sub(d)
+                                            For Each Enlace In {"VnlURLTelteRix", "VnlEmailTelteRix", "VnlEmailPropio", "VnlURLMTEntretenimiento"}
+                                                Clic(d, Enlace)
+                                            Next
+                                            Disparar(d.Controls.Find("VnlMasVersiones", True)(0), "OnClick", EventArgs.Empty)
+                                            d.Close()
+                                        End Sub)
+                     F.MenuAcerca.PerformClick()
+                     Respuestas.Enqueue(Sub(d)
+                                            Clic(d, "VnlTT2011")
+                                            Clic(d, "VnlWebMT")
+                                            d.Close()
+                                        End Sub)
+                     F.MenuActivacion.PerformClick()
+                     Assert.Equal(9, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm: Cannot find")).Count)
+                 End Sub)
+    End Sub
+    ''' <summary>Plays the player's cards by button to the end of the round, going on to the next one.</summary>
+    Private Shared Sub JugarRonda(ByVal F As TrucoTec)
+        PorTipo("FinRonda") = Sub(d) Disparar(CType(d, FinRonda).BtnMesa, "OnClick", EventArgs.Empty)
+        For Boton As Short = 1 To 3
+            If F.BtnCarta(Boton).Enabled Then Disparar(F.BtnCarta(Boton), "OnClick", EventArgs.Empty)
+        Next
+        PorTipo.Remove("FinRonda")
+    End Sub
+
+    <Fact>
+    Public Sub ElEnvidoQueridoLoGanaElMayorTantoConfirmado()
+        Dim F = Iniciar()
+        Dim Dicho As Boolean
+        Ejecutar(Sub()
+                     If Not F.MenuRecuerdoSi.Checked Then F.MenuRecuerdoSi.PerformClick()
+                     F.MenuConfirmarTantoFlor.PerformClick()
+                     PorTipo("Pregunta") = Sub(d) Disparar(CType(d, Pregunta).BtnSi, "OnClick", EventArgs.Empty)
+                     ' The player tells the true tanto once the computer wants the envido.
+                     PorTipo("Tanto") = Sub(d)
+                                            Dicho = True
+                                            Disparar(d.Controls.Find("BtnNumeroTanto" & Operacion.ValorTantoJugador, True)(0), "OnClick", EventArgs.Empty)
+                                        End Sub
+                     F.MenuFlorNo.PerformClick()
+                     For Intento = 1 To 40
+                         NuevoJuego(F, 0, F.MenuComienzoJugador)
+                         Vistos.Clear()
+                         Disparar(F.BtnEnvido, "OnClick", EventArgs.Empty)
+                         If Dicho Then Exit For
+                     Next
+                     F.MenuConfirmarTantoFlor.PerformClick()
+                     Assert.True(Dicho)
+                     Assert.Contains("Pregunta: ¿Seguro? ¿Tienes " & Operacion.ValorTantoJugador & " puntos?", Vistos)
+                     Dim Gana = Operacion.ValorTantoJugador > Operacion.ValorTantoCompu
+                     Assert.Equal(If(Gana, "Ana", "Computadora"), Operacion.QuienGanoTanto)
+                     Dim Fila = Consultar("SELECT * FROM TantoJugador").Rows.Cast(Of DataRow).Last
+                     Assert.Equal({"E", CStr(Operacion.ValorTantoJugador), CStr(Gana)}, {CStr(Fila("Tipo")), CStr(Fila("Numero")), CStr(CBool(Fila("GanoJugador")))})
+                     JugarRonda(F)
+                     Assert.True(Val(If(Gana, F.TexJugador, F.TexComputadora).Text) >= 2, F.TexJugador.Text & F.TexComputadora.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CincoTantosRecordadosTraenLaEstadistica()
+        Dim F = Iniciar()
+        Dim Datos As String = ""
+        Ejecutar(Sub()
+                     Operacion.SubAbrirTblBD("SELECT * FROM TantoJugador")
+                     For n = 1 To 5
+                         Dim Fila = Operacion.TTbl.NewRow
+                         Fila("Jugador") = "Ana" : Fila("Tipo") = "E" : Fila("Numero") = 20 + n
+                         Fila("MintioJugador") = False : Fila("GanoJugador") = n > 2
+                         Operacion.TTbl.Rows.Add(Fila)
+                     Next
+                     Operacion.BDTbl.Update(Operacion.TTbl)
+                     If Not F.MenuRecuerdoSi.Checked Then F.MenuRecuerdoSi.PerformClick()
+                     PorTipo("Estadistica") = Sub(d)
+                                                  Dim Dialogo = CType(d, Estadistica)
+                                                  Datos = Dialogo.TexTanto.Text & "/" & Val(Dialogo.TexJugado.Text)
+                                                  d.Close()
+                                              End Sub
+                     F.MenuFlorNo.PerformClick()
+                     NuevoJuego(F, 1, F.MenuComienzoJugador)
+                     Disparar(F.BtnEnvido, "OnClick", EventArgs.Empty)
+                 End Sub)
+        Assert.StartsWith("Envido/", Datos)
+        Assert.True(Val(Datos.Substring(7)) >= 5)
+    End Sub
+
+    <Fact>
+    Public Sub LaFlorDelJugadorSeCantaYSumaTres()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     F.MenuFlorSi.PerformClick()
+                     For Semilla = 1 To 300
+                         Rnd(-1) : Randomize(Semilla)
+                         NuevoJuego(F, 2, F.MenuComienzoJugador)
+                         If Enumerable.Range(1, 3).Select(Function(n) Operacion.PaloCartasTanto(Operacion.CartasRepartidas(n))).Distinct.Count = 1 Then Exit For
+                     Next
+                     Assert.True(F.BtnFlor.Enabled)
+                     Disparar(F.BtnFlor, "OnClick", EventArgs.Empty)
+                     Assert.Equal("Ana", Operacion.QuienCantoFlor)
+                     JugarRonda(F)
+                     Assert.True(Val(F.TexJugador.Text) >= 3 Or Val(F.TexComputadora.Text) >= 4, F.TexJugador.Text & F.TexComputadora.Text)
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ElJuegoTerminaAlLlegarAlPuntaje()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     NuevoJuego(F, 0, F.MenuComienzoJugador)
+                     F.TexComputadora.Text = Str(14)
+                     PorTipo("FinRonda") = Sub(d) Disparar(CType(d, FinRonda).BtnMesa, "OnClick", EventArgs.Empty)
+                     PorTipo("FinJuegos") = Sub(d) Disparar(CType(d, FinJuegos).BtnAceptar, "OnClick", EventArgs.Empty)
+                     PorTipo("Pregunta") = Sub(d) Disparar(CType(d, Pregunta).BtnNo, "OnClick", EventArgs.Empty)
+                     F.BtnMazo.PerformClick()
+                     Assert.DoesNotContain(Vistos, Function(v) v.StartsWith("MessageBoxForm") Or v.StartsWith("Fallo"))
+                     Assert.Contains(Vistos, Function(v) v.StartsWith("FinJuegos: ") And v.Contains("TE GANE EL JUEGO"))
+                     Assert.Contains("Pregunta: ¿Comenzar un nuevo juego?", Vistos)
+                     Assert.Equal(0, Val(F.TexJugador.Text) + Val(F.TexComputadora.Text))
+                     ' The next game reads back the levels that the match stored.
+                     NuevoJuego(F, 0, F.MenuComienzoJugador)
+                     Assert.DoesNotContain(Vistos, Function(v) v.StartsWith("MessageBoxForm"))
+                 End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub UnaCartaSoltadaFueraDeLaMesaVuelveASuLugar()
+        Dim F = Iniciar()
+        Ejecutar(Sub()
+                     NuevoJuego(F, 2, F.MenuComienzoJugador)
+                     Dim Segunda = F.Carta(Operacion.CartasRepartidas(2))
+                     Disparar(Segunda, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5, 5, 0))
+                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5 + 600 - 317, 5, 0))
+                     Disparar(Segunda, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                     Assert.True(Esperar(Function() Segunda.Left = 317 And Segunda.Top = 226))
+                     Assert.Equal(0, Operacion.NumeroCartaMano1JugadaJugador)
+                 End Sub)
+    End Sub
 End Class
