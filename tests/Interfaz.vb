@@ -109,16 +109,24 @@ Public Module Interfaz
     End Function
 
     ''' <summary>
-    ''' Mono's help opens the viewer that MONO_HELP_VIEWER names: here a script that writes the file
-    ''' it is given into the file whose name this returns.
+    ''' Clicks the help menu and returns the file that the help viewer was given. Mono's help opens
+    ''' the viewer that MONO_HELP_VIEWER names: here a script that notes its argument.
     ''' </summary>
-    Public Function VisorDeAyuda() As String
+    Public Function AbrirAyuda(ByVal Menu As MenuItem) As String
         Dim Visor = IO.Path.GetTempFileName
         IO.File.WriteAllText(Visor, "#!/bin/sh" & vbLf & "echo ""$1"" > " & Visor & ".txt" & vbLf)
         Shell("chmod +x " & Visor, AppWinStyle.Hide, True)
         Environment.SetEnvironmentVariable("MONO_HELP_VIEWER", Visor)
-        Return Visor & ".txt"
+        Menu.PerformClick()
+        Return If(Esperar(Function() IO.File.Exists(Visor & ".txt")), IO.File.ReadAllText(Visor & ".txt").Trim, "")
     End Function
+
+    ''' <summary>Clicks each named link of a dialog.</summary>
+    Public Sub PulsarEnlaces(ByVal Dialogo As Form, ByVal ParamArray Enlaces() As String)
+        For Each Enlace In Enlaces
+            Disparar(Dialogo.Controls.Find(Enlace, True)(0), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
+        Next
+    End Sub
 
     ''' <summary>Answers the next dialog by clicking the named button.</summary>
     Public Sub Pulsar(ByVal Boton As String)

@@ -316,12 +316,9 @@ Public Class RenraNexTests
     <Fact>
     Public Sub AyudaYEnlacesLleganAlVisorYAlNavegador()
         ' There is no browser or mail client here: each link ends in its own error box.
-        Dim Visto = VisorDeAyuda()
         Dim F = Iniciar()
         Ejecutar(Sub()
-                     F.MenuAyuda.PerformClick()
-                     Assert.True(Esperar(Function() IO.File.Exists(Visto)))
-                     Assert.EndsWith("Ayuda.chm", IO.File.ReadAllText(Visto).Trim)
+                     Assert.EndsWith("Ayuda.chm", AbrirAyuda(F.MenuAyuda))
                      Assert.Empty(Vistos)
                      F.MenuTelteRix.PerformClick()
                      Assert.Equal(1, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm")).Count)
@@ -331,9 +328,7 @@ Public Class RenraNexTests
                      Pulsar("BtnSi")
                      F.MenuDonacion.PerformClick()
                      Respuestas.Enqueue(Sub(d)
-                                            For Each Enlace In {"VnlURL", "VnlCFuenteMT", "VnlEmailTelteRix", "VnlEmailHotmail"}
-                                                Disparar(d.Controls.Find(Enlace, True)(0), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
-                                            Next
+                                            PulsarEnlaces(d, "VnlURL", "VnlCFuenteMT", "VnlEmailTelteRix", "VnlEmailHotmail")
                                             d.Close()
                                         End Sub)
                      F.MenuAcerca.PerformClick()

@@ -166,6 +166,14 @@ Public Class TrucoTecTests
         Next
     End Function
 
+    ''' <summary>Drags a card by the mouse, moving it by X and Y, and drops it.</summary>
+    Private Shared Sub Arrastrar(ByVal Carta As Control, ByVal X As Integer, ByVal Y As Integer)
+        Disparar(Carta, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+        Disparar(Carta, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5, 5, 0))
+        Disparar(Carta, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5 + X, 5 + Y, 0))
+        Disparar(Carta, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+    End Sub
+
     <Fact>
     Public Sub UnaCartaArrastradaCuentaSuLugarEnLaMano()
         Dim F = Iniciar()
@@ -173,10 +181,7 @@ Public Class TrucoTecTests
                      NuevoJuego(F, 2, F.MenuComienzoJugador)
                      Dim Segunda = F.Carta(Operacion.CartasRepartidas(2))
                      Assert.Equal(317, Segunda.Left)
-                     Disparar(Segunda, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
-                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5, 5, 0))
-                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5 + 250 - 317, 5 + 55 - 226, 0))
-                     Disparar(Segunda, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                     Arrastrar(Segunda, 250 - 317, 55 - 226)
                      Assert.Equal(2, Operacion.NumeroCartaMano1JugadaJugador)
                      Assert.Equal(Operacion.ValoresCartas(Operacion.CartasRepartidas(2)), Operacion.ValorCartaMano1JugadaJugador)
                  End Sub)
@@ -456,26 +461,19 @@ Public Class TrucoTecTests
     <Fact>
     Public Sub AyudaYEnlacesLleganAlVisorYAlNavegador()
         ' There is no browser or mail client here: each link ends in its own error box.
-        Dim Visto = VisorDeAyuda()
         Dim F = Iniciar()
-        Dim Clic = Sub(d As Form, Enlace As String) Disparar(d.Controls.Find(Enlace, True)(0), "OnLinkClicked", New LinkLabelLinkClickedEventArgs(Nothing))
         Ejecutar(Sub()
-                     F.MenuAyuda.PerformClick()
-                     Assert.True(Esperar(Function() IO.File.Exists(Visto)))
-                     Assert.EndsWith("Ayuda.chm", IO.File.ReadAllText(Visto).Trim)
+                     Assert.EndsWith("Ayuda.chm", AbrirAyuda(F.MenuAyuda))
                      F.MenuTelteRix.PerformClick()
                      F.MenuMasVersiones.PerformClick()
                      Respuestas.Enqueue(Sub(d)
-                                            For Each Enlace In {"VnlURLTelteRix", "VnlEmailTelteRix", "VnlEmailPropio", "VnlURLMTEntretenimiento"}
-                                                Clic(d, Enlace)
-                                            Next
+                                            PulsarEnlaces(d, "VnlURLTelteRix", "VnlEmailTelteRix", "VnlEmailPropio", "VnlURLMTEntretenimiento")
                                             Disparar(d.Controls.Find("VnlMasVersiones", True)(0), "OnClick", EventArgs.Empty)
                                             d.Close()
                                         End Sub)
                      F.MenuAcerca.PerformClick()
                      Respuestas.Enqueue(Sub(d)
-                                            Clic(d, "VnlTT2011")
-                                            Clic(d, "VnlWebMT")
+                                            PulsarEnlaces(d, "VnlTT2011", "VnlWebMT")
                                             d.Close()
                                         End Sub)
                      F.MenuActivacion.PerformClick()
@@ -594,10 +592,7 @@ Public Class TrucoTecTests
         Ejecutar(Sub()
                      NuevoJuego(F, 2, F.MenuComienzoJugador)
                      Dim Segunda = F.Carta(Operacion.CartasRepartidas(2))
-                     Disparar(Segunda, "OnMouseDown", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
-                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5, 5, 0))
-                     Disparar(Segunda, "OnMouseMove", New MouseEventArgs(MouseButtons.Right, 0, 5 + 600 - 317, 5, 0))
-                     Disparar(Segunda, "OnMouseUp", New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0))
+                     Arrastrar(Segunda, 600 - 317, 0)
                      Assert.True(Esperar(Function() Segunda.Left = 317 And Segunda.Top = 226))
                      Assert.Equal(0, Operacion.NumeroCartaMano1JugadaJugador)
                  End Sub)
