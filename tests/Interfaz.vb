@@ -98,9 +98,9 @@ Public Module Interfaz
         Disparar(Control, "OnMouseMove", New MouseEventArgs(MouseButtons.None, 0, 5, 5, 0))
     End Sub
 
-    ''' <summary>Lets the forms' thread work until Condicion holds, for at most ten seconds.</summary>
-    Public Function Esperar(ByVal Condicion As Func(Of Boolean)) As Boolean
-        Dim Limite = Date.Now.AddSeconds(10)
+    ''' <summary>Lets the forms' thread work until Condicion holds, for at most Segundos.</summary>
+    Public Function Esperar(ByVal Condicion As Func(Of Boolean), Optional ByVal Segundos As Double = 10) As Boolean
+        Dim Limite = Date.Now.AddSeconds(Segundos)
         Do Until Condicion() Or Date.Now > Limite
             Application.DoEvents()
             Thread.Sleep(10)

@@ -1285,6 +1285,17 @@ Module Operacion
             .CartaFondo6.Visible = False
         End With
     End Sub
+    ''' <summary>
+    ''' The game ends its dialogs by hiding them (Visible = False). Mono then raises no FormClosed,
+    ''' and the windows that ShowDialog disabled stay disabled; this raises it as Windows does,
+    ''' which enables them again.
+    ''' </summary>
+    Public Sub SubDialogoOculto(ByVal sender As Object, ByVal e As EventArgs)
+        Dim Dialogo As Form = CType(sender, Form)
+        If Dialogo.Modal And Not Dialogo.Visible Then
+            GetType(Form).GetMethod("OnFormClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Dialogo, New Object() {New FormClosedEventArgs(CloseReason.None)})
+        End If
+    End Sub
     Public Sub SubLlamarMensaje(ByRef Mensaje As String, ByRef Tipo As String)
         Dim excepcion As Exception
         Try

@@ -68,8 +68,7 @@ Friend Class Tanto
         End If
     End Sub
 
-    Private Sub Tanto_FormClosed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.FormClosed, Me.FormClosing
-        ' Hiding the dialog (Visible = False) ends it with FormClosing alone, so both reset it.
+    Private Sub Tanto_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         SubDesactivarBtnTanto()
         ' Resets the height so the number row is hidden again.
         Me.Height = 203

@@ -72,6 +72,9 @@ Partial Friend Class TrucoTec
 			Dim TFila As DataRow
 			
 			Me.Cursor = Cursors.WaitCursor
+			For Each Dialogo As Form In New Form() {FrmTanto, FrmFlores, FrmTantoRemoto, FrmFloresRemoto, FrmFinRonda, FrmFinRondaRemoto, FrmTrucoTantoRemoto, FrmFinJuegosRemoto, FrmMensaje, FrmPregunta}
+				AddHandler Dialogo.VisibleChanged, AddressOf SubDialogoOculto
+			Next
 			ContrincanteSeleccionInicio = 3
 			IrMazo = False
 			

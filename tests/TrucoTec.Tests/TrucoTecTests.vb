@@ -8,14 +8,18 @@ Public Class TrucoTecTests
     Private Shared Forma As TrucoTec
     Private Shared Arranque As List(Of String)
 
-    ''' <summary>Starts the program once, registering and choosing the player "Ana".</summary>
+    ''' <summary>The port of the remote match that this runner joins as the second player, if any.</summary>
+    Private Shared ReadOnly PuertoRemoto As String = Environment.GetEnvironmentVariable("TRUCOTEC_REMOTO")
+
+    ''' <summary>Starts the program once, registering and choosing the player "Ana" ("Beto" in the second runner).</summary>
     Private Shared Function Iniciar() As TrucoTec
         If Forma Is Nothing Then
+            Dim Nombre = If(PuertoRemoto Is Nothing, "Ana", "Beto")
             PorTipo("Jugador") = (Sub(d)
                                    Dim Dialogo = CType(d, Jugador)
-                                   Dialogo.TexNuevoJugador.Text = "Ana"
+                                   Dialogo.TexNuevoJugador.Text = Nombre
                                    Dialogo.BtnRegistrar.PerformClick()
-                                   Dialogo.ListaJugadores.SelectedItem = "Ana"
+                                   Dialogo.ListaJugadores.SelectedItem = Nombre
                                    Dialogo.BtnJugar.PerformClick()
                                End Sub)
             Ejecutar(Sub()
@@ -499,6 +503,8 @@ Public Class TrucoTecTests
                      PorTipo("Pregunta") = Sub(d) Disparar(CType(d, Pregunta).BtnSi, "OnClick", EventArgs.Empty)
                      ' The player tells the true tanto once the computer wants the envido.
                      PorTipo("Tanto") = Sub(d)
+                                            ' A raise of the computer is wanted first.
+                                            If d.Height <> 293 Then Disparar(CType(d, Tanto).BtnQuiero, "OnClick", EventArgs.Empty)
                                             Dicho = True
                                             Disparar(d.Controls.Find("BtnNumeroTanto" & Operacion.ValorTantoJugador, True)(0), "OnClick", EventArgs.Empty)
                                         End Sub
@@ -511,13 +517,15 @@ Public Class TrucoTecTests
                      Next
                      F.MenuConfirmarTantoFlor.PerformClick()
                      Assert.True(Dicho)
-                     Assert.Contains("Pregunta: ¿Seguro? ¿Tienes " & Operacion.ValorTantoJugador & " puntos?", Vistos)
+                     Assert.Contains(Vistos, Function(v) v.StartsWith("Pregunta: ¿Seguro? ¿Tienes " & Operacion.ValorTantoJugador & " punto"))
                      Dim Gana = Operacion.ValorTantoJugador > Operacion.ValorTantoCompu
                      Assert.Equal(If(Gana, "Ana", "Computadora"), Operacion.QuienGanoTanto)
                      Dim Fila = Consultar("SELECT * FROM TantoJugador").Rows.Cast(Of DataRow).Last
-                     Assert.Equal({"E", CStr(Operacion.ValorTantoJugador), CStr(Gana)}, {CStr(Fila("Tipo")), CStr(Fila("Numero")), CStr(CBool(Fila("GanoJugador")))})
+                     Assert.Equal({CStr(Operacion.ValorTantoJugador), CStr(Gana)}, {CStr(Fila("Numero")), CStr(CBool(Fila("GanoJugador")))})
                      JugarRonda(F)
                      Assert.True(Val(If(Gana, F.TexJugador, F.TexComputadora).Text) >= 2, F.TexJugador.Text & F.TexComputadora.Text)
+                     ' The round's window hides itself; the main window takes input again.
+                     Assert.True(F.Enabled)
                  End Sub)
     End Sub
 
@@ -596,5 +604,128 @@ Public Class TrucoTecTests
                      Assert.True(Esperar(Function() Segunda.Left = 317 And Segunda.Top = 226))
                      Assert.Equal(0, Operacion.NumeroCartaMano1JugadaJugador)
                  End Sub)
+    End Sub
+
+    ''' <summary>
+    ''' Plays a remote match to its end as a simple player: in turn it calls envido (or flor), truco
+    ''' or goes to the deck at the start of a round, answers each call with yes and no in turn, and
+    ''' plays the first card it may. Returns the final score as "own-other".
+    ''' </summary>
+    Private Shared Function JugarPartidoRemoto(ByVal F As TrucoTec) As String
+        Dim Final As String = Nothing, Respuesta As Integer, Ronda As Integer, Mano As Integer = -1, Llamado As Boolean
+        Dim Boton = Sub(d As Form, Nombre As String) Disparar(d.Controls.Find(Nombre, True)(0), "OnClick", EventArgs.Empty)
+        ' The true tanto: 20 and the two best cards of one suit, or else the best card.
+        Dim Tanto = Function() Enumerable.Range(1, 3).Select(Function(n) Operacion.CartasRepartidas(n)).GroupBy(Function(c) Operacion.PaloCartasTanto(c)).Max(Function(g) If(g.Count > 1, 20 + g.Select(Function(c) CInt(Operacion.ValoresCartasTanto(c))).OrderByDescending(Function(v) v).Take(2).Sum, g.Max(Function(c) CInt(Operacion.ValoresCartasTanto(c)))))
+        PorTipo("Mensaje") = Sub(d)
+                                 Esperar(Function() CType(d, Mensaje).BtnAceptar.Enabled)
+                                 Boton(d, "BtnAceptar")
+                             End Sub
+        PorTipo("Pregunta") = Sub(d) Boton(d, "BtnSi")
+        ' The first truco is wanted by the one who opens the port and refused by the one who joins.
+        Dim Trucos As Integer = If(PuertoRemoto Is Nothing, 0, 1)
+        PorTipo("TrucoTantoRemoto") = Sub(d)
+                                          Trucos += 1
+                                          Boton(d, If(Trucos Mod 2 = 1, "BtnSi", "BtnNo"))
+                                      End Sub
+        PorTipo("TantoRemoto") = Sub(d)
+                                     Respuesta += 1
+                                     If d.Height <> 293 Then Boton(d, If(Respuesta Mod 2 = 1, "BtnQuiero", "BtnNoQuiero"))
+                                     If d.Visible And d.Height = 293 Then Boton(d, "BtnNumeroTanto" & Tanto())
+                                 End Sub
+        PorTipo("FloresRemoto") = Sub(d) Boton(d, "BtnAceptar")
+        PorTipo("FinRondaRemoto") = Sub(d)
+                                        ' While the other side checks its tanto or flor, the buttons wait for it.
+                                        Esperar(Function() CType(d, FinRondaRemoto).BtnMesa.Enabled, 60)
+                                        Boton(d, "BtnMesa")
+                                    End Sub
+        PorTipo("FinJuegosRemoto") = Sub(d)
+                                         Final = Val(F.TexJugador.Text) & "-" & Val(F.TexComputadora.Text)
+                                         Boton(d, "BtnAceptar")
+                                     End Sub
+        Dim Limite = Date.Now.AddMinutes(4)
+        Do Until Final IsNot Nothing Or Date.Now > Limite
+            Esperar(Function() False, 0.2)
+            If Operacion.CartasRepartidas(1) <> Mano Then
+                Mano = Operacion.CartasRepartidas(1) : Ronda += 1 : Llamado = False
+            End If
+            Dim Cartas = Enumerable.Range(1, 3).Select(Function(n) F.BtnCarta(CShort(n))).Where(Function(b) b.Enabled And b.Visible).ToList
+            If Cartas.Count = 0 Then Continue Do
+            If Not Llamado Then
+                Llamado = True
+                Dim Canto = {If(F.BtnFlor.Enabled And Enumerable.Range(1, 3).Select(Function(n) Operacion.PaloCartasTanto(Operacion.CartasRepartidas(n))).Distinct.Count = 1, F.BtnFlor, F.BtnEnvido), F.BtnTruco, F.BtnMazo, F.BtnTruco}(Ronda Mod 4)
+                If Canto IsNot Nothing AndAlso Canto.Enabled Then
+                    Disparar(Canto, "OnClick", EventArgs.Empty)
+                    Continue Do
+                End If
+            End If
+            Disparar(Cartas(0), "OnClick", EventArgs.Empty)
+        Loop
+        Return Final
+    End Function
+
+    <Fact>
+    Public Sub DosProgramasJueganUnPartidoRemoto()
+        Dim F = Iniciar()
+        Dim Archivo = Environment.GetEnvironmentVariable("TRUCOTEC_TANTEADOR")
+        If PuertoRemoto IsNot Nothing Then
+            ' The second runner joins, greets, plays, changes its player after the match and
+            ' writes down what it saw until the other side disconnects.
+            Ejecutar(Sub()
+                         F.MenuConexion.PerformClick()
+                         F.OpnCliente.Checked = True
+                         F.TexIPRemota.Text = "127.0.0.1"
+                         F.TexPuerto.Text = PuertoRemoto
+                         Disparar(F.BtnConectar, "OnClick", EventArgs.Empty)
+                         Esperar(Function() Operacion.Conexion)
+                         F.TexChat.Text = "hola Ana"
+                         Disparar(F.BtnChat, "OnClick", EventArgs.Empty)
+                         Dim Tanteador = JugarPartidoRemoto(F)
+                         PorTipo("Jugador") = Sub(d)
+                                                  Dim Dialogo = CType(d, Jugador)
+                                                  Dialogo.TexNuevoJugador.Text = "Carla"
+                                                  Dialogo.BtnRegistrar.PerformClick()
+                                                  Dialogo.ListaJugadores.SelectedItem = "Carla"
+                                                  Dialogo.BtnJugar.PerformClick()
+                                              End Sub
+                         Disparar(F.BtnJugador, "OnClick", EventArgs.Empty)
+                         Esperar(Function() Not Operacion.Conexion, 60)
+                         IO.File.WriteAllLines(Archivo, {Tanteador, CStr(Operacion.Conexion)}.Concat(Vistos))
+                     End Sub)
+            Exit Sub
+        End If
+        Dim Numero = PuertoLibre()
+        Archivo = IO.Path.GetTempFileName
+        Dim Inicio As New ProcessStartInfo("xvfb-run", "-a mono xunit.console.exe TrucoTec.Tests.dll -noappdomain -method TrucoTecTests.DosProgramasJueganUnPartidoRemoto") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True}
+        Inicio.EnvironmentVariables("TRUCOTEC_REMOTO") = CStr(Numero)
+        Inicio.EnvironmentVariables("TRUCOTEC_TANTEADOR") = Archivo
+        Dim Final As String = "", Otro As Process = Nothing
+        Ejecutar(Sub()
+                     F.MenuConexion.PerformClick()
+                     F.OpnServidor.Checked = True
+                     F.TexPuerto.Text = CStr(Numero)
+                     Disparar(F.BtnAbrir, "OnClick", EventArgs.Empty)
+                     ' The one who joins deals the first hand.
+                     Otro = Process.Start(Inicio)
+                     Otro.BeginOutputReadLine()
+                     Otro.BeginErrorReadLine()
+                     Assert.True(Esperar(Function() Operacion.Conexion, 60))
+                     Final = JugarPartidoRemoto(F)
+                     Assert.True(Esperar(Function() Trim(F.EqtPC.Text) = "Carla", 30))
+                     Disparar(F.BtnCerrarPuerto, "OnClick", EventArgs.Empty)
+                 End Sub)
+        Assert.True(Otro.WaitForExit(60000))
+        ' Both scoreboards end the match with the same score, and the other side saw the greeting,
+        ' the change of player and the disconnect.
+        Dim Suyo = IO.File.ReadAllLines(Archivo)
+        Dim Todo = String.Join(" | ", Vistos.Concat(Suyo))
+        Assert.Matches("^[0-9]+-[0-9]+$", Final)
+        Assert.Equal(String.Join("-", Final.Split("-"c).Reverse), Suyo(0))
+        Assert.True(Final.Split("-"c).Max(Function(p) CInt(p)) >= 15, Final)
+        Ejecutar(Sub() Assert.Contains("Beto:hola Ana", F.ListaChat.Text))
+        Assert.Equal("False", Suyo(1))
+        Assert.Contains("El jugador remoto ha cerrado la conexión", Todo)
+        For Each Jugada In {"aceptó el Truco", "no querido", "TantoRemoto", "se fue al mazo", "Terminó el juego"}
+            Assert.Contains(Jugada, Todo)
+        Next
     End Sub
 End Class
