@@ -128,6 +128,17 @@ Public Module Interfaz
         Next
     End Sub
 
+    ''' <summary>Runs one test method again in a runner of its own, with Variable set to 1, and returns what that runner printed.</summary>
+    Public Function OtroRunner(ByVal Ensamblado As String, ByVal Metodo As String, ByVal Variable As String) As String
+        Dim Inicio As New ProcessStartInfo("mono", "xunit.console.exe " & Ensamblado & " -noappdomain -method " & Metodo) With {.UseShellExecute = False, .RedirectStandardOutput = True}
+        Inicio.EnvironmentVariables(Variable) = "1"
+        Dim Runner = Process.Start(Inicio)
+        Dim Salida = Runner.StandardOutput.ReadToEnd
+        ' Mono's finalizers may still fail while the process ends, so its exit code is not read.
+        Runner.WaitForExit(60000)
+        Return Salida
+    End Function
+
     ''' <summary>Answers the next dialog by clicking the named button.</summary>
     Public Sub Pulsar(ByVal Boton As String)
         Respuestas.Enqueue(Sub(f) CType(f.Controls.Find(Boton, True)(0), Button).PerformClick())

@@ -347,13 +347,8 @@ Public Class RenraNexTests
                      End Sub)
             Exit Sub
         End If
-        Dim Inicio As New ProcessStartInfo("mono", "xunit.console.exe RenraNex.Tests.dll -noappdomain -method RenraNexTests.SalirTerminaElProgramaSinGuardar") With {.UseShellExecute = False, .RedirectStandardOutput = True}
-        Inicio.EnvironmentVariables("RENRANEX_SALIR") = "1"
         Dim Antes = Consultar("SELECT * FROM Puntajes").Rows.Count
-        Dim Runner = Process.Start(Inicio)
-        Dim Salida = Runner.StandardOutput.ReadToEnd
-        ' Mono's finalizers may still fail while the process ends, so its exit code is not read.
-        Assert.True(Runner.WaitForExit(60000))
+        Dim Salida = OtroRunner("RenraNex.Tests.dll", "RenraNexTests.SalirTerminaElProgramaSinGuardar", "RENRANEX_SALIR")
         Assert.Contains("Starting:", Salida)
         Assert.DoesNotContain("Finished:", Salida)
         Assert.Equal(Antes, Consultar("SELECT * FROM Puntajes").Rows.Count)

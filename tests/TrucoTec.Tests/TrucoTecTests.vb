@@ -728,4 +728,23 @@ Public Class TrucoTecTests
             Assert.Contains(Jugada, Todo)
         Next
     End Sub
+
+    <Fact>
+    Public Sub CerrarLaVentanaPreguntaYSalirTermina()
+        ' Salir ends the process, so this test runs itself again in a runner of its own.
+        If Environment.GetEnvironmentVariable("TRUCOTEC_SALIR") = "1" Then
+            Dim F = Iniciar()
+            Ejecutar(Sub()
+                         NuevoJuego(F, 0, F.MenuComienzoJugador)
+                         F.Close()
+                         Console.WriteLine(String.Join(" | ", Vistos))
+                         F.MenuSalir.PerformClick()
+                     End Sub)
+            Exit Sub
+        End If
+        Dim Salida = OtroRunner("TrucoTec.Tests.dll", "TrucoTecTests.CerrarLaVentanaPreguntaYSalirTermina", "TRUCOTEC_SALIR")
+        Assert.Contains("Has decidido finalizar el juego en curso", Salida)
+        Assert.Contains("Starting:", Salida)
+        Assert.DoesNotContain("Finished:", Salida)
+    End Sub
 End Class
