@@ -1288,11 +1288,11 @@ Module Operacion
     ''' <summary>
     ''' The game ends its dialogs by hiding them (Visible = False). Mono then raises no FormClosed,
     ''' and the windows that ShowDialog disabled stay disabled; this raises it as Windows does,
-    ''' which enables them again.
+    ''' which enables them again. A dialog that was closed has already left OpenForms.
     ''' </summary>
     Public Sub SubDialogoOculto(ByVal sender As Object, ByVal e As EventArgs)
         Dim Dialogo As Form = CType(sender, Form)
-        If Dialogo.Modal And Not Dialogo.Visible Then
+        If Dialogo.Modal And Not Dialogo.Visible And Application.OpenForms.Cast(Of Form).Contains(Dialogo) Then
             GetType(Form).GetMethod("OnFormClosed", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Dialogo, New Object() {New FormClosedEventArgs(CloseReason.None)})
         End If
     End Sub
