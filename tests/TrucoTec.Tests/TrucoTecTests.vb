@@ -518,7 +518,8 @@ Public Class TrucoTecTests
                      F.MenuConfirmarTantoFlor.PerformClick()
                      Assert.True(Dicho)
                      Assert.Contains(Vistos, Function(v) v.StartsWith("Pregunta: ¿Seguro? ¿Tienes " & Operacion.ValorTantoJugador & " punto"))
-                     Dim Gana = Operacion.ValorTantoJugador > Operacion.ValorTantoCompu
+                     ' The player is mano, so a tie is the player's.
+                     Dim Gana = Operacion.ValorTantoJugador >= Operacion.ValorTantoCompu
                      Assert.Equal(If(Gana, "Ana", "Computadora"), Operacion.QuienGanoTanto)
                      Dim Fila = Consultar("SELECT * FROM TantoJugador").Rows.Cast(Of DataRow).Last
                      Assert.Equal({CStr(Operacion.ValorTantoJugador), CStr(Gana)}, {CStr(Fila("Numero")), CStr(CBool(Fila("GanoJugador")))})
