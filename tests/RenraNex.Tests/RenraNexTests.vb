@@ -287,11 +287,13 @@ Public Class RenraNexTests
         Dim F = Iniciar()
         Ejecutar(Sub()
                      Operacion.GlbPublicidad = True
+                     Dim Ancho = F.WebPropaganda.Width
                      Mover(F)
-                     Assert.Equal(500, F.WebPropaganda.Width)
+                     Assert.Equal(Ancho, F.WebPropaganda.Width)
                      F.WebPropaganda.Navigate("http://otra.example/")
                      Mover(F)
                      Assert.True(F.BtnTTVolver.Visible)
+                     Assert.Equal(F.Width - 5, F.WebPropaganda.Width)
                      F.BtnTTVolver.PerformClick()
                      Assert.Equal(500, F.WebPropaganda.Width)
                      Assert.False(Operacion.GlbPublicidad)

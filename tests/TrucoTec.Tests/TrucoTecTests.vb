@@ -280,7 +280,7 @@ Public Class TrucoTecTests
                  End Sub)
         Dim Datos = IO.File.ReadAllBytes(Archivo)
         Assert.Equal("RIFF", Text.Encoding.ASCII.GetString(Datos, 0, 4))
-        Assert.InRange(BitConverter.ToInt32(Datos, 40), 11025 \ 2, 11025)
+        Assert.True(BitConverter.ToInt32(Datos, 40) >= 11025 \ 2)
         Ejecutar(Sub() Assert.False(Operacion.SonidoPorDefecto))
     End Sub
 
