@@ -6,9 +6,9 @@ Public Class Actualizacion
         Dim AS1 As Boolean = ActualizacionSoftwareSi
         Dim AV1 As Boolean = ActualizacionVersionSi
         TrucoTec.Cursor = Cursors.WaitCursor
-        ' Tmp holds the minute of the first manual check from either button, so both limits count
+        ' Inicio holds the time of the first manual check from either button, so both limits count
         ' from one start.
-        If Tmp = 0 Then Tmp = TimeOfDay.Minute
+        If Inicio = Date.MinValue Then Inicio = Now
 
         ActualizacionSoftwareSi = True
         ActualizacionVersionSi = False
@@ -22,9 +22,9 @@ Public Class Actualizacion
 
         CantidadUpdateSoftware = CantidadUpdateSoftware + 1
 
-        ' This fires only on exactly the fifth click. Minute runs 0 to 59, so Tmp 50 and now 5
-        ' gives -45, which also counts as under 15.
-        If CantidadUpdateSoftware = 5 And ((TimeOfDay.Minute - Tmp) < 15) Then
+        ' This fires only on exactly the fifth click. The elapsed time is counted from Inicio,
+        ' so it does not wrap with the hour.
+        If CantidadUpdateSoftware = 5 And ((Now - Inicio).TotalMinutes < 15) Then
             MessageBox.Show("Demasiadas consultas de actualización de archivo de ""Ayuda"" en un corto plazo de tiempo.", "TelteRix TrucoTec 2010", MessageBoxButtons.OK, MessageBoxIcon.Information)
             BtnSoftware.Enabled = False
         End If
@@ -33,18 +33,18 @@ Public Class Actualizacion
 
     End Sub
     ''' <summary>
-    ''' Counters and start minute belong to this window instance and start over when it is reopened.
+    ''' Counters and start time belong to this window instance and start over when it is reopened.
     ''' </summary>
     Private CantidadUpdateSoftware As Integer = 0
     Private CantidadUpdateVersion As Integer = 0
-    Private Tmp As Integer = 0
+    Private Inicio As Date = Date.MinValue
 
     Private Sub BtnVersion_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnVersion.Click
         Dim AS1 As Boolean = ActualizacionSoftwareSi
         Dim AV1 As Boolean = ActualizacionVersionSi
         TrucoTec.Cursor = Cursors.WaitCursor
 
-        If Tmp = 0 Then Tmp = TimeOfDay.Minute
+        If Inicio = Date.MinValue Then Inicio = Now
 
         ActualizacionVersionSi = True
         ActualizacionSoftwareSi = False
@@ -57,7 +57,7 @@ Public Class Actualizacion
         '+++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++++
         CantidadUpdateVersion = CantidadUpdateVersion + 1
 
-        If CantidadUpdateVersion = 5 And ((TimeOfDay.Minute - Tmp) < 15) Then
+        If CantidadUpdateVersion = 5 And ((Now - Inicio).TotalMinutes < 15) Then
             MessageBox.Show("Demasiadas consultas de actualización de archivo de ""Ayuda"" en un corto plazo de tiempo.", "TelteRix TrucoTec 2010", MessageBoxButtons.OK, MessageBoxIcon.Information)
             BtnVersion.Enabled = False
         End If
