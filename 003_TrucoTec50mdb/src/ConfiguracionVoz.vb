@@ -206,6 +206,7 @@ Friend Class ConfiguracionVoz
             OpnPerderMano.Enabled = False
             OpnPerderPartido.Enabled = False
             OpnEhh.Enabled = False
+            OpnMentira.Enabled = False
             OpnEnvido.Checked = False
             OpnRealEnvido.Checked = False
             OpnFaltaenvido.Checked = False
@@ -223,6 +224,7 @@ Friend Class ConfiguracionVoz
             OpnPerderMano.Checked = False
             OpnPerderPartido.Checked = False
             OpnEhh.Checked = False
+            OpnMentira.Checked = False
             EqtEstado.Enabled = False
             BtnGrabar.Enabled = False
             BtnDetener.Enabled = False

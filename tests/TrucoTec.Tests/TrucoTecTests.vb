@@ -446,18 +446,21 @@ Public Class TrucoTecTests
         Dim F = Iniciar()
         Dim Archivo = IO.Path.Combine(Application.StartupPath, "Sonido", "Truco.wav")
         IO.File.WriteAllText(Archivo, "otra voz")
-        Dim SinLlamada As Boolean
+        Dim SinLlamada, MentiraActiva As Boolean
         Ejecutar(Sub()
                      Respuestas.Enqueue(Sub(d)
                                             Dim Dialogo = CType(d, ConfiguracionVoz)
                                             Dialogo.OpnConfiguracion.Checked = True
                                             SinLlamada = Not Dialogo.BtnGrabar.Enabled
                                             Disparar(Dialogo.BtnRestablecer, "OnClick", EventArgs.Empty)
+                                            Dialogo.OpnDefecto.Checked = True
+                                            MentiraActiva = Dialogo.OpnMentira.Enabled
                                             Dialogo.Close()
                                         End Sub)
                      F.MenuVozConfiguracion.PerformClick()
                  End Sub)
         Assert.True(SinLlamada)
+        Assert.False(MentiraActiva)
         Assert.Contains("Mensaje: Los archivos ""wav"" se han restablecido.", Vistos)
         Assert.Equal(IO.File.ReadAllBytes(IO.Path.Combine(Application.StartupPath, "Truco.wav")), IO.File.ReadAllBytes(Archivo))
     End Sub
