@@ -77,6 +77,13 @@ Friend Class FinJuegosRemoto
     End Sub
 	
 
+    Private Sub FinJuegosRemoto_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        If Me.Imagen.BackgroundImage IsNot Nothing Then
+            Me.Imagen.BackgroundImage.Dispose()
+            Me.Imagen.BackgroundImage = Nothing
+        End If
+    End Sub
+
     ''' <summary>
     ''' Same sizing as the local dialog: label width plus 130, centred on the primary screen.
     ''' </summary>
