@@ -79,21 +79,21 @@ Friend Class FinRonda
                 Select Case CartasUsadasTanto
                     Case 1
                         SubCartasUsadasTanto(4, 5)
-                        If ((NumeroCartaMano1JugadaCompu <> 4 And NumeroCartaMano2JugadaCompu <> 5) Or (NumeroCartaMano1JugadaCompu <> 5 And NumeroCartaMano2JugadaCompu <> 4)) Then
+                        If Not ((NumeroCartaMano1JugadaCompu = 4 And NumeroCartaMano2JugadaCompu = 5) Or (NumeroCartaMano1JugadaCompu = 5 And NumeroCartaMano2JugadaCompu = 4)) Then
                             SubMostrarCartaTantoCompu()
                         End If
                     Case 2
                         SubCartasUsadasTanto(4, 6)
-                        If ((NumeroCartaMano1JugadaCompu <> 4 And NumeroCartaMano2JugadaCompu <> 6) Or (NumeroCartaMano1JugadaCompu <> 6 And NumeroCartaMano2JugadaCompu <> 4)) Then
+                        If Not ((NumeroCartaMano1JugadaCompu = 4 And NumeroCartaMano2JugadaCompu = 6) Or (NumeroCartaMano1JugadaCompu = 6 And NumeroCartaMano2JugadaCompu = 4)) Then
                             SubMostrarCartaTantoCompu()
                         End If
                     Case 3
                         SubCartasUsadasTanto(5, 6)
-                        If ((NumeroCartaMano1JugadaCompu <> 5 And NumeroCartaMano2JugadaCompu <> 6) Or (NumeroCartaMano1JugadaCompu <> 6 And NumeroCartaMano2JugadaCompu <> 5)) Then
+                        If Not ((NumeroCartaMano1JugadaCompu = 5 And NumeroCartaMano2JugadaCompu = 6) Or (NumeroCartaMano1JugadaCompu = 6 And NumeroCartaMano2JugadaCompu = 5)) Then
                             SubMostrarCartaTantoCompu()
                         End If
                     Case Else
-                        If (NumeroCartaMano1JugadaCompu <> CartasUsadasTanto Or NumeroCartaMano2JugadaCompu <> CartasUsadasTanto) Then
+                        If (NumeroCartaMano1JugadaCompu <> CartasUsadasTanto And NumeroCartaMano2JugadaCompu <> CartasUsadasTanto) Then
                             SubMostrarCartaTantoCompu()
                         End If
                 End Select
@@ -259,7 +259,7 @@ Friend Class FinRonda
     ''' and 317.
     ''' </summary>
     Private Sub EqtMensaje_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EqtMensaje.SizeChanged
-        If EqtMensaje.Width < 160 Then
+        If EqtMensaje.Width < 228 Then
             Me.Width = 368
         Else
             Me.Width = EqtMensaje.Width + 140
@@ -412,7 +412,7 @@ Friend Class FinRonda
             With TrucoTec
                 Select Case ComoSeCantoTanto
                     Case "Falta Envido", "Real Envido", "Envido" : .TexComputadora.Text = Str(Val(.TexComputadora.Text) + 1)
-                    Case "Envido Real Envido", "Envido Falta Envido" : .TexComputadora.Text = Str(Val(.TexComputadora.Text) + 2)
+                    Case "Envido Envido", "Envido Real Envido", "Envido Falta Envido" : .TexComputadora.Text = Str(Val(.TexComputadora.Text) + 2)
                     Case "Real Envido Falta Envido" : .TexComputadora.Text = Str(Val(.TexComputadora.Text) + 3)
                     Case "Envido Real Envido Falta Envido" : .TexComputadora.Text = Str(Val(.TexComputadora.Text) + 5)
                 End Select
