@@ -500,7 +500,7 @@ Friend Class FinRondaRemoto
     ''' </summary>
     Private Sub EqtMensaje_SizeChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EqtMensaje.SizeChanged
         With Me
-            If EqtMensaje.Width < 160 Then
+            If EqtMensaje.Width + 140 < 368 Then
                 .Width = 368
             Else
                 .Width = EqtMensaje.Width + 140
