@@ -27,6 +27,14 @@ Friend Class SeleccionContrincante
 
 	End Sub
 
+	Private Sub SeleccionContrincante_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+		If Image2.BackgroundImage IsNot Nothing Then
+			Dim Imagen As System.Drawing.Image = Image2.BackgroundImage
+			Image2.BackgroundImage = Nothing
+			Imagen.Dispose()
+		End If
+	End Sub
+
 	Private Sub BtnJugar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnJugar.Click
 
 		If Operacion.ContrincanteSeleccionInicio < 0 Then
