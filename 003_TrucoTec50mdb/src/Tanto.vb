@@ -125,7 +125,7 @@ Friend Class Tanto
                     End If
                 Case "anda", "¡anda!", "¡¡anda!!", "anda!", "anda!!", "andá", "¡andá!", "¡¡andá!!", "andá!", "andá!!", "es mentira", "es mentira!", "¡¡es mentira!!", "es mentira!", "es mentira!!"
                     BtnAnda_Click(BtnAnda, New System.EventArgs())
-                Case "con flor me achico", "con flor juego", "contra flor al juego", "aceptar", "ok", "bien", "Truco", "Re-Truco", "Vale 4"
+                Case "con flor me achico", "con flor juego", "contra flor al juego", "aceptar", "ok", "bien", "truco", "re-truco", "vale 4"
                     SubTuCantoDesactivado()
                 Case "0"
                     If ESinVerReglas = True Then
@@ -303,13 +303,15 @@ Friend Class Tanto
         With TrucoTec
             Select Case ComoSeCantoTanto
                 Case "Falta Envido", "Real Envido", "Envido"
-                    ' Refusal gives the computer 1, 2 or 3 points depending on the chain, and only
-                    ' checks for game end. "Envido Envido" is not listed, so it gets no check.
+                    ' Refusal gives the computer 1, 2, 3 or 5 points depending on the chain, and
+                    ' only checks for game end.
                     If Val(.TexComputadora.Text) + 1 >= CantidadPuntos Then SubTantoFlorGeneroFin()
-                Case "Envido Real Envido", "Envido Falta Envido"
+                Case "Envido Real Envido", "Envido Falta Envido", "Envido Envido"
                     If Val(.TexComputadora.Text) + 2 >= CantidadPuntos Then SubTantoFlorGeneroFin()
                 Case "Real Envido Falta Envido"
                     If Val(.TexComputadora.Text) + 3 >= CantidadPuntos Then SubTantoFlorGeneroFin()
+                Case "Envido Real Envido Falta Envido"
+                    If Val(.TexComputadora.Text) + 5 >= CantidadPuntos Then SubTantoFlorGeneroFin()
                 Case "Envidito"
                     CantoTanto = "EnviditoNoQuerido"
                     SubLlamarMensaje(Exclamacion & "Gracias!! Era solo envidito. Lo tendré en cuenta!! Mientes?", "E")
@@ -461,10 +463,10 @@ Friend Class Tanto
         SubMensajeSonoro("Ehh")
         Texto = Me.EqtTanto.Text.Substring(Me.EqtTanto.Text.Length - 4)
         If Texto = "ste!" Then
-            ' This waits on the UI thread until the seconds in TimeString have moved on by two.
-            ' That is between one and two real seconds, and the window does not repaint meanwhile.
-            Tiempo = CDate(TimeString)
-            Do Until DateDiff(DateInterval.Second, Tiempo, CDate(TimeString)) > 1
+            ' This waits on the UI thread until the clock has moved on by two seconds.
+            ' The window does not repaint meanwhile.
+            Tiempo = Now
+            Do Until DateDiff(DateInterval.Second, Tiempo, Now) > 1
             Loop
             Select Case ComoSeCantoTanto
                 Case "Falta Envido", "Envido Falta Envido"
