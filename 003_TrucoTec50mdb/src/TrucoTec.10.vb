@@ -40,7 +40,7 @@ Partial Friend Class TrucoTec
 		
 		' Keeps everything after the first 28 characters of Dato as the text shown for the
 		' previous round.
-		If VB.Len(Dato) > 16 Then
+		If VB.Len(Dato) > 27 Then
 			TexMano1.Text = VB.Right(Dato, VB.Len(Dato) - 28)
 		End If
 		
@@ -72,7 +72,7 @@ Partial Friend Class TrucoTec
 	
 	Private Sub SubJugarRemotoMano3(ByRef Dato As String)
 		
-		If VB.Len(Dato) > 16 Then
+		If VB.Len(Dato) > 27 Then
 			TexMano2.Text = VB.Right(Dato, VB.Len(Dato) - 28)
 		End If
 		
@@ -561,21 +561,21 @@ Partial Friend Class TrucoTec
 			Select Case CartasUsadasTanto
 				Case 1
 					SubCartasUsadasTantoRemoto(4, 5)
-					If (NumeroCartaMano1JugadaCompu <> 4 And NumeroCartaMano2JugadaCompu <> 5) Or (NumeroCartaMano1JugadaCompu <> 5 And NumeroCartaMano2JugadaCompu <> 4) Then
+					If Not ((NumeroCartaMano1JugadaCompu = 4 And NumeroCartaMano2JugadaCompu = 5) Or (NumeroCartaMano1JugadaCompu = 5 And NumeroCartaMano2JugadaCompu = 4)) Then
 						SubMostrarCartaTantoJugadorRemoto()
 					End If
 				Case 2
 					SubCartasUsadasTantoRemoto(4, 6)
-					If (NumeroCartaMano1JugadaCompu <> 4 And NumeroCartaMano2JugadaCompu <> 6) Or (NumeroCartaMano1JugadaCompu <> 6 And NumeroCartaMano2JugadaCompu <> 4) Then
+					If Not ((NumeroCartaMano1JugadaCompu = 4 And NumeroCartaMano2JugadaCompu = 6) Or (NumeroCartaMano1JugadaCompu = 6 And NumeroCartaMano2JugadaCompu = 4)) Then
 						SubMostrarCartaTantoJugadorRemoto()
 					End If
 				Case 3
 					SubCartasUsadasTantoRemoto(5, 6)
-					If (NumeroCartaMano1JugadaCompu <> 5 And NumeroCartaMano2JugadaCompu <> 6) Or (NumeroCartaMano1JugadaCompu <> 6 And NumeroCartaMano2JugadaCompu <> 5) Then
+					If Not ((NumeroCartaMano1JugadaCompu = 5 And NumeroCartaMano2JugadaCompu = 6) Or (NumeroCartaMano1JugadaCompu = 6 And NumeroCartaMano2JugadaCompu = 5)) Then
 						SubMostrarCartaTantoJugadorRemoto()
 					End If
 				Case Else
-					If NumeroCartaMano1JugadaCompu <> CartasUsadasTanto Or NumeroCartaMano2JugadaCompu <> CartasUsadasTanto Then
+					If NumeroCartaMano1JugadaCompu <> CartasUsadasTanto And NumeroCartaMano2JugadaCompu <> CartasUsadasTanto Then
 						SubMostrarCartaTantoJugadorRemoto()
 					End If
 			End Select
