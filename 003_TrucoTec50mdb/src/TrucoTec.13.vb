@@ -85,7 +85,10 @@ Partial Friend Class TrucoTec
                     ' the real limits were not met.
                     JugaPerdio = Not ((ValoresCartas(CartasRepartidas(4)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(5)) <= AuxCartas45) Or _
              (ValoresCartas(CartasRepartidas(4)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(6)) <= AuxCartas45) Or _
-             (ValoresCartas(CartasRepartidas(5)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(6)) <= AuxCartas45))
+             (ValoresCartas(CartasRepartidas(5)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(6)) <= AuxCartas45) Or _
+             (ValoresCartas(CartasRepartidas(5)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(4)) <= AuxCartas45) Or _
+             (ValoresCartas(CartasRepartidas(6)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(4)) <= AuxCartas45) Or _
+             (ValoresCartas(CartasRepartidas(6)) <= AuxCartaMasPoderosa And ValoresCartas(CartasRepartidas(5)) <= AuxCartas45))
                     SubCantoQuieroTruco("Re-Truco", JugaPerdio)
                 Else
                     SubVerificarTodoTrucoPorPuntos()
@@ -320,7 +323,7 @@ Partial Friend Class TrucoTec
                          (Rnd() < 0.6 And ValoresCartas(CartasRepartidas(NumeroCartaAdivinar1)) <= AuxCartas45) Then
                         If ValoresCartas(CartasRepartidas(NumeroCartaAdivinar1)) > AuxCartaMasPoderosa _
                         Then JugaPerdio = True
-                        SubCantoQuieroTruco("Re-Truco", False)
+                        SubCantoQuieroTruco("Re-Truco", JugaPerdio)
                     Else
                         SubVerificarTodoTrucoPorPuntos()
                     End If
