@@ -145,14 +145,16 @@ Partial Friend Class TrucoTec
 
     Private Sub MenuVozPCSi_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuVozPCSi.Click
         Try
-            SubAbrirTblBD("SELECT * FROM Configuracion")
-            With TTbl.Rows(0)
-                MenuVozPCSi.Checked = True
-                MenuVozPCNo.Checked = False
-                .Item("Multimedia") = True
-                BDTbl.Update(TTbl)
-                TTbl.AcceptChanges()
-            End With
+            If ErrorDriverDatos = False Then
+                SubAbrirTblBD("SELECT * FROM Configuracion")
+                With TTbl.Rows(0)
+                    MenuVozPCSi.Checked = True
+                    MenuVozPCNo.Checked = False
+                    .Item("Multimedia") = True
+                    BDTbl.Update(TTbl)
+                    TTbl.AcceptChanges()
+                End With
+            End If
         Catch ex As Exception
             MessageBox.Show(ex.Message, "TelteRix TrucoTec 2010", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
