@@ -181,6 +181,8 @@ Partial Friend Class TrucoTec
         DisJuego.ForeColor = SystemColors.WindowText
         FrmActivar.EqtClave.ForeColor = SystemColors.WindowText
         FrmActivar.EqtCodigo.ForeColor = SystemColors.WindowText
+        FrmActualizacion.EqtAutomatica.ForeColor = SystemColors.WindowText
+        FrmActualizacion.EqtComentario.ForeColor = SystemColors.WindowText
         FrmMensaje.EqtEspera.ForeColor = SystemColors.WindowText
         FrmMensaje.EqtMensaje.ForeColor = SystemColors.WindowText
         FrmPregunta.EqtMensaje.ForeColor = SystemColors.WindowText

@@ -259,6 +259,7 @@ Public Class TrucoTecTests
                      F.MenuFondoSin.PerformClick()
                      Assert.Null(F.BackgroundImage)
                      Assert.Null(Operacion.FrmActualizacion.BackgroundImage)
+                     Assert.Equal(SystemColors.WindowText, Operacion.FrmActualizacion.EqtComentario.ForeColor)
                  End Sub)
     End Sub
 
