@@ -540,7 +540,7 @@ Partial Friend Class TrucoTec
 							If Operacion.CancelarTruco Or Operacion.FinJuego Then
 								Exit Sub
 							End If
-						ElseIf VB.Rnd() < 0.5 And ValorTrucoPosible >= 8 And Operacion.CantoTruco = "Nada" And Operacion.QuienCantaTruco = "" And Operacion.JugadorActivoPC <> "Los Dinosaurios" Then 
+						ElseIf VB.Rnd() < 0.5 And ValorTrucoPosible >= 8 And Operacion.CantoTruco = "Truco" And Operacion.QuienCantaTruco = "Computadora" And Operacion.JugadorActivoPC <> "Los Dinosaurios" Then 
 							Call SubCantoSoloRetruco()
 							If Operacion.CancelarTruco Or Operacion.FinJuego Then
 								Exit Sub
