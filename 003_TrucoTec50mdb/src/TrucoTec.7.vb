@@ -46,9 +46,9 @@ Partial Friend Class TrucoTec
                         SubValorTrucoPosible2Cartas(NumeroCartaLibre2, ValorTrucoPosible, NumeroCartaMano2JugadaJugador)
 					End If
 				Else
-					' In this branch a second candidate of 0 or 7 also counts as impossible, so
-					' only the first card's pairing is used.
-					If 0 >= NumeroCartaLibre2 Or NumeroCartaLibre2 >= 7 _
+					' In this branch, if the second candidate is impossible, only the first
+					' card's pairing is used.
+					If 0 > NumeroCartaLibre2 Or NumeroCartaLibre2 > 7 _
 						Or NumeroCartaLibre2 = ValoresCartasTanto(CartasRepartidas(NumeroCartaMano2JugadaJugador)) Then
 						SubValorTrucoPosible2Cartas(NumeroCartaLibre1, ValorTrucoPosible, NumeroCartaMano1JugadaJugador)
 					Else
