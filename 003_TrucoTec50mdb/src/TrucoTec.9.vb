@@ -201,7 +201,7 @@ Partial Class TrucoTec
         Else
             If Microsoft.VisualBasic.Left(DatoObtenido, 5) = "Mano1" Then
                 'Jugó el otro jugador, y yo debo realizar mi jugada.
-                SubJugarPrimera(CShort(Microsoft.VisualBasic.Right(DatoObtenido, Len(DatoObtenido) - 5)))
+                SubJugarPrimera(CShort(Mid(DatoObtenido, 6, 1)))
                 ' A longer message carries a JugarRemotoMano1 message from position 7, which is
                 ' passed on without the first six characters. Any other tail is treated as a send
                 ' error and ends the game.
@@ -214,7 +214,7 @@ Partial Class TrucoTec
                 End If
             ElseIf Microsoft.VisualBasic.Left(DatoObtenido, 5) = "Mano2" Then
                 'Jugó el otro jugador, y yo debo realizar mi jugada.
-                SubJugarSegunda(CShort(Microsoft.VisualBasic.Right(DatoObtenido, Len(DatoObtenido) - 5)))
+                SubJugarSegunda(CShort(Mid(DatoObtenido, 6, 1)))
                 ' Same layout as Mano1, with JugarRemotoMano2 as the only accepted tail.
                 If Len(DatoObtenido) > 6 And Mid(DatoObtenido, 7, 16) = "JugarRemotoMano2" Then
                     SubJugarRemotoMano2(Microsoft.VisualBasic.Right(DatoObtenido, Len(DatoObtenido) - 6))

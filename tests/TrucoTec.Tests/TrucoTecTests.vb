@@ -361,6 +361,13 @@ Public Class TrucoTecTests
                      F.TexChat.Text = "sí, ya"
                      Disparar(F.BtnChat, "OnClick", EventArgs.Empty)
                      Assert.True(Esperar(Function() Recibido.Contains("ChatAna:sí, ya")))
+                     ' The other side deals and is mano; its first card and its request to play
+                     ' the first hand arrive in one piece.
+                     Par.SendData("Carta4101Carta5102Carta6103Carta1104Carta2105Carta3106NombreJugadorRemotoQuienEsManoBeto" & Space(26) & "CantidadPuntos" & Operacion.CantidadPuntos & "Flor" & F.MenuFlorSi.Checked)
+                     Assert.True(Esperar(Function() Recibido.Exists(Function(r) r.StartsWith("NombreJugadorRemoto"))))
+                     Par.SendData("Mano14JugarRemotoMano1")
+                     Assert.True(Esperar(Function() F.BtnCarta(1).Enabled), String.Join(" / ", Vistos))
+                     Assert.True(F.Carta(4).Visible)
                      Disparar(F.BtnCerrarPuerto, "OnClick", EventArgs.Empty)
                      Assert.True(Esperar(Function() Recibido.Contains("CierreConexion")))
                      Assert.False(Operacion.Conexion)
