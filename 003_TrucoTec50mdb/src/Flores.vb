@@ -734,11 +734,11 @@ Friend Class Flores
 
         If StrSub = "ste!" Then
 
-            ' TimeString has one-second resolution, so this loop waits between one and two seconds
-            ' before replaying the call. The UI thread does nothing else meanwhile.
-            StrInicioHora = TimeString
+            ' This loop waits until the clock has moved on by two seconds before replaying the
+            ' call. The UI thread does nothing else meanwhile.
+            StrInicioHora = Now
             Do
-            Loop While DateDiff(DateInterval.Second, StrInicioHora, CDate(TimeString)) <= 1
+            Loop While DateDiff(DateInterval.Second, StrInicioHora, Now) <= 1
 
             Select Case CantoFlor
 

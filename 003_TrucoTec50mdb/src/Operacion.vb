@@ -533,9 +533,9 @@ Module Operacion
                     Carpeta = "Sonido\"
                 End If
                 Sonido.NombreDeArchivo = Application.StartupPath & "\" & Carpeta & Archivo & ".wav"
-                FechaSonora = TimeString
+                FechaSonora = Now
                 Do
-                Loop Until DateDiff(DateInterval.Second, FechaSonora, CDate(TimeString)) > 0.8
+                Loop Until DateDiff(DateInterval.Second, FechaSonora, Now) > 0.8
                 Sonido.Reproducir()
             End If
         Catch excepcion As Exception
