@@ -495,9 +495,9 @@ Public Class TrucoTecTests
                      Assert.Equal(9, Vistos.Where(Function(v) v.StartsWith("MessageBoxForm: Cannot find")).Count)
                  End Sub)
     End Sub
-    ''' <summary>Plays the player's cards by button to the end of the round, going on to the next one.</summary>
+    ''' <summary>Plays the player's cards by button to the end of the round, then shows them, so a won tanto or flor is proven.</summary>
     Private Shared Sub JugarRonda(ByVal F As TrucoTec)
-        PorTipo("FinRonda") = Sub(d) Disparar(CType(d, FinRonda).BtnMesa, "OnClick", EventArgs.Empty)
+        PorTipo("FinRonda") = Sub(d) Disparar(CType(d, FinRonda).BtnMostrarCarta, "OnClick", EventArgs.Empty)
         For Boton As Short = 1 To 3
             If F.BtnCarta(Boton).Enabled Then Disparar(F.BtnCarta(Boton), "OnClick", EventArgs.Empty)
         Next
