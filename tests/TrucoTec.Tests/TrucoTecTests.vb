@@ -646,9 +646,10 @@ Public Class TrucoTecTests
                                  End Sub
         PorTipo("FloresRemoto") = Sub(d) Boton(d, "BtnAceptar")
         PorTipo("FinRondaRemoto") = Sub(d)
-                                        ' While the other side checks its tanto or flor, the buttons wait for it.
-                                        Esperar(Function() CType(d, FinRondaRemoto).BtnMesa.Enabled, 60)
-                                        Boton(d, "BtnMesa")
+                                        ' While the other side checks its tanto or flor, the buttons wait for it. The
+                                        ' cards are shown, so a won tanto or flor is proven.
+                                        Esperar(Function() CType(d, FinRondaRemoto).BtnMostrarCarta.Enabled, 60)
+                                        Boton(d, "BtnMostrarCarta")
                                     End Sub
         PorTipo("FinJuegosRemoto") = Sub(d)
                                          Final = Val(F.TexJugador.Text) & "-" & Val(F.TexComputadora.Text)
@@ -680,8 +681,10 @@ Public Class TrucoTecTests
         Dim F = Iniciar()
         Dim Archivo = Environment.GetEnvironmentVariable("TRUCOTEC_TANTEADOR")
         If PuertoRemoto IsNot Nothing Then
-            ' The second runner joins, greets, plays, changes its player after the match and
-            ' writes down what it saw until the other side disconnects.
+            ' The second runner joins, plays, greets and changes its player after the match and
+            ' writes down what it saw until the other side disconnects. The greeting comes after the
+            ' match: both runners share one database, and an error box from it while the other side
+            ' accepts the connection would let the greeting in before that side clears its chat.
             Ejecutar(Sub()
                          F.MenuConexion.PerformClick()
                          F.OpnCliente.Checked = True
@@ -689,9 +692,9 @@ Public Class TrucoTecTests
                          F.TexPuerto.Text = PuertoRemoto
                          Disparar(F.BtnConectar, "OnClick", EventArgs.Empty)
                          Esperar(Function() Operacion.Conexion)
+                         Dim Tanteador = JugarPartidoRemoto(F)
                          F.TexChat.Text = "hola Ana"
                          Disparar(F.BtnChat, "OnClick", EventArgs.Empty)
-                         Dim Tanteador = JugarPartidoRemoto(F)
                          PorTipo("Jugador") = Sub(d)
                                                   Dim Dialogo = CType(d, Jugador)
                                                   Dialogo.TexNuevoJugador.Text = "Carla"
