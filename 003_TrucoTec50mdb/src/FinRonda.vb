@@ -259,7 +259,7 @@ Friend Class FinRonda
     ''' and 317.
     ''' </summary>
     Private Sub EqtMensaje_SizeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EqtMensaje.SizeChanged
-        If EqtMensaje.Width < 228 Then
+        If EqtMensaje.Width + 140 < 368 Then
             Me.Width = 368
         Else
             Me.Width = EqtMensaje.Width + 140
