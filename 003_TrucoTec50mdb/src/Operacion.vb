@@ -886,7 +886,7 @@ Module Operacion
         Dim PuntosResultado As Int32
         With TrucoTec
             Select Case ComoSeCantoTanto
-                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
+                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
                     PuntosResultado = CantidadPuntos - Val(.TexComputadora.Text)
                 Case "Envido Envido Real Envido"
                     PuntosResultado = 7
@@ -905,7 +905,7 @@ Module Operacion
     Public Sub SubDarPuntosJugadorTantoRemoto()
         With TrucoTec
             Select Case ComoSeCantoTanto
-                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
+                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
                     .TexJugador.Text = Str(Val(.TexJugador.Text) + CantidadPuntos - Val(.TexComputadora.Text))
                 Case "Envido Envido Real Envido"
                     .TexJugador.Text = Str(Val(.TexJugador.Text) + 7)
@@ -978,7 +978,7 @@ Module Operacion
         Dim PuntosResultado As Int32
         If Not JugadorMintioFin Then
             Select Case ComoSeCantoTanto
-                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
+                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
                     With TrucoTec
                         PuntosResultado = CByte(CantidadPuntos - Val(.TexJugador.Text) + 5)
                     End With
@@ -1000,7 +1000,7 @@ Module Operacion
         If Not JugadorMintioFin And Not FinJuego Then
             With TrucoTec
                 Select Case ComoSeCantoTanto
-                    Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
+                    Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
                         .TexComputadora.Text = Str(Val(.TexComputadora.Text) + CantidadPuntos - Val(.TexJugador.Text) + 5)
                     Case "Envido Envido Real Envido"
                         .TexComputadora.Text = Str(Val(.TexComputadora.Text) + 12)
@@ -1046,7 +1046,7 @@ Module Operacion
         QuienGanoTanto = TrucoTec.EqtJugador.Text
         With TrucoTec
             Select Case ComoSeCantoTanto
-                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
+                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
                     If Val(.TexJugador.Text) + CantidadPuntos - Val(.TexComputadora.Text) >= CantidadPuntos Then SubTantoFlorGeneroFinRemoto()
                 Case "Envido Envido Real Envido"
                     If Val(.TexJugador.Text) + 7 >= CantidadPuntos Then SubTantoFlorGeneroFinRemoto()
@@ -1073,9 +1073,9 @@ Module Operacion
         SubLlamarMensaje("Ganaste el tanto de la Flor" & PorMano & "!!", Ex)
         QuienGanoFlor = TrucoTec.EqtJugador.Text
         With TrucoTec
-            If CantoFlor = "FlorJuego" And Val(.TexComputadora.Text) + 6 >= CantidadPuntos Then
+            If CantoFlor = "FlorJuego" And Val(.TexJugador.Text) + 6 >= CantidadPuntos Then
                 SubTantoFlorGeneroFinRemoto()
-            ElseIf CantoFlor = "FlorContra" And Val(.TexComputadora.Text) + CantidadPuntos - Val(.TexJugador.Text) >= CantidadPuntos Then
+            ElseIf CantoFlor = "FlorContra" And Val(.TexJugador.Text) + CantidadPuntos - Val(.TexComputadora.Text) >= CantidadPuntos Then
                 SubTantoFlorGeneroFinRemoto()
             End If
         End With
@@ -1103,7 +1103,7 @@ Module Operacion
         QuienGanoTanto = TrucoTec.EqtPC.Text
         With TrucoTec
             Select Case ComoSeCantoTanto
-                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
+                Case FaltaEnvido, "Envido Falta Envido", "Real Envido Falta Envido", "Envido Real Envido Falta Envido", "Envido Envido Falta Envido", "Envido Envido Real Envido Falta Envido"
                     If Val(.TexComputadora.Text) + CantidadPuntos - Val(.TexJugador.Text) >= CantidadPuntos Then SubTantoFlorGeneroFinRemoto()
                 Case "Envido Envido Real Envido"
                     If Val(.TexComputadora.Text) + 7 >= CantidadPuntos Then SubTantoFlorGeneroFinRemoto()
