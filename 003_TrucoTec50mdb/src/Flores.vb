@@ -426,7 +426,15 @@ Friend Class Flores
 
                 Case "que cantaste?", "¿que cantaste?", "¡¿que cantaste?!", "qué cantaste?", "¿qué cantaste?", "¡¿qué cantaste?!"
 
-                    Call BtnQueCantaste_Click(BtnQueCantaste, New System.EventArgs())
+                    If BtnQueCantaste.Enabled Then
+
+                        Call BtnQueCantaste_Click(BtnQueCantaste, New System.EventArgs())
+
+                    Else
+
+                        Call Operacion.SubTuCantoDesactivado()
+
+                    End If
 
                 Case "con flor me achico"
 
@@ -786,6 +794,10 @@ Friend Class Flores
                 ' other length would break this.
                 Call SubQuienGana(sender.ToString.Substring(sender.ToString.Length - 2))
 
+            Else
+
+                Exit Sub
+
             End If
 
         Else
@@ -794,8 +806,7 @@ Friend Class Flores
 
         End If
 
-        ' This runs on every path, so declining the confirmation still closes the dialog without
-        ' picking a winner.
+        ' Declining the confirmation returns above, so the dialog stays open for another number.
         Me.Close()
 
     End Sub

@@ -86,7 +86,11 @@ Friend Class Tanto
             ' lower case.
             Select Case Me.TexCanto.Text.ToLower.Trim
                 Case "que cantaste?", "¿que cantaste?", "¡¿que cantaste?!", "qué cantaste?!"
-                    BtnQueCantaste_Click(BtnQueCantaste, New System.EventArgs())
+                    If BtnQueCantaste.Enabled = True Then
+                        BtnQueCantaste_Click(BtnQueCantaste, New System.EventArgs())
+                    Else
+                        SubTuCantoDesactivado()
+                    End If
                 Case "quiero"
                     If BtnQuiero.Enabled = True Then
                         BtnQuiero_Click(BtnQuiero, New System.EventArgs())

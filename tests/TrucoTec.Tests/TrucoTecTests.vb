@@ -347,11 +347,16 @@ Public Class TrucoTecTests
                      Disparar(F.BtnAbrir, "OnClick", EventArgs.Empty)
                      Assert.True(F.EqtEstadoConexion.Text = "Estado: Puerto abierto..", String.Join(" / ", Vistos))
                      Dim Recibido As New List(Of String)
+                     ' What the other side answers to a message that holds the key.
+                     Dim Contesta As New Dictionary(Of String, String)
                      Dim Par As New AxMSWinsockLib.AxWinsock With {.RemoteHost = "127.0.0.1", .RemotePort = Numero}
                      AddHandler Par.DataArrival, Sub(s, e)
                                                      Dim Dato As Object = Nothing
                                                      Par.GetData(Dato)
                                                      Recibido.Add(CStr(Dato))
+                                                     For Each Clave In Contesta.Keys.Where(Function(k) CStr(Dato).Contains(k)).ToList
+                                                         Par.SendData(Contesta(Clave))
+                                                     Next
                                                  End Sub
                      Par.Connect()
                      Assert.True(Esperar(Function() Operacion.Conexion), F.EqtEstadoConexion.Text & String.Join(" / ", Vistos))
@@ -368,6 +373,34 @@ Public Class TrucoTecTests
                      Par.SendData("Mano14JugarRemotoMano1")
                      Assert.True(Esperar(Function() F.BtnCarta(1).Enabled), String.Join(" / ", Vistos))
                      Assert.True(F.Carta(4).Visible)
+                     ' A falta envido over envido envido, and a flor juego six points from the end,
+                     ' each won here over the other side's 20: the match would end.
+                     Dim Final = Function() Vistos.Where(Function(v) v.StartsWith("FinRondaRemoto: Con los puntos jugados se generaría el final")).Count
+                     Contesta("ReTantoFaltaEnvido") = "Tanto20"
+                     Contesta("AceptoFlorCantaLocal") = "Flor20"
+                     PorTipo("Pregunta") = Sub(d) Disparar(If(CType(d, Pregunta).EqtMensaje.Text.EndsWith("¿Son buenas?"), CType(d, Pregunta).BtnNo, CType(d, Pregunta).BtnSi), "OnClick", EventArgs.Empty)
+                     PorTipo("TantoRemoto") = Sub(d) Disparar(CType(d, TantoRemoto).BtnFaltaEnvido, "OnClick", EventArgs.Empty)
+                     PorTipo("FloresRemoto") = Sub(d) Disparar(CType(d, FloresRemoto).BtnAceptar, "OnClick", EventArgs.Empty)
+                     ' The window that waits for the answer then opens its numbers: 33 is told.
+                     Dim Reloj As New Windows.Forms.Timer With {.Interval = 50, .Enabled = True}
+                     AddHandler Reloj.Tick, Sub()
+                                                For Each Ventana As Form In {Operacion.FrmTantoRemoto, Operacion.FrmFloresRemoto}
+                                                    If Ventana.Visible And Ventana.Height = 293 Then
+                                                        Reloj.Stop()
+                                                        Disparar(Ventana.Controls.Find("BtnNumeroTanto33", True)(0), "OnClick", EventArgs.Empty)
+                                                        Reloj.Start()
+                                                    End If
+                                                Next
+                                            End Sub
+                     Contesta("CantoEnvidoAlRemoto") = "ReTantoEnvidoEnvido"
+                     Assert.True(F.BtnEnvido.Enabled)
+                     Disparar(F.BtnEnvido, "OnClick", EventArgs.Empty)
+                     Assert.True(Esperar(Function() Final() = 1), String.Join(" / ", Vistos))
+                     Assert.Equal("Envido Envido Falta Envido", Operacion.ComoSeCantoTanto)
+                     F.TexJugador.Text = Str(Operacion.CantidadPuntos - 6)
+                     Par.SendData("ReCantoFlorJuegoAlRemoto")
+                     Assert.True(Esperar(Function() Final() = 2), String.Join(" / ", Vistos))
+                     Reloj.Dispose()
                      Disparar(F.BtnCerrarPuerto, "OnClick", EventArgs.Empty)
                      Assert.True(Esperar(Function() Recibido.Contains("CierreConexion")))
                      Assert.False(Operacion.Conexion)
@@ -512,11 +545,14 @@ Public Class TrucoTecTests
                      If Not F.MenuRecuerdoSi.Checked Then F.MenuRecuerdoSi.PerformClick()
                      F.MenuConfirmarTantoFlor.PerformClick()
                      PorTipo("Pregunta") = Sub(d) Disparar(CType(d, Pregunta).BtnSi, "OnClick", EventArgs.Empty)
-                     ' The player tells the true tanto once the computer wants the envido.
+                     ' The player tells the true tanto once the computer wants the envido; the
+                     ' question typed over the cleared call only answers that it is not offered.
                      PorTipo("Tanto") = Sub(d)
                                             ' A raise of the computer is wanted first.
                                             If d.Height <> 293 Then Disparar(CType(d, Tanto).BtnQuiero, "OnClick", EventArgs.Empty)
                                             Dicho = True
+                                            CType(d, Tanto).TexCanto.Text = "¿que cantaste?"
+                                            Disparar(CType(d, Tanto).TexCanto, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
                                             Disparar(d.Controls.Find("BtnNumeroTanto" & Operacion.ValorTantoJugador, True)(0), "OnClick", EventArgs.Empty)
                                         End Sub
                      F.MenuFlorNo.PerformClick()
@@ -528,6 +564,7 @@ Public Class TrucoTecTests
                      Next
                      F.MenuConfirmarTantoFlor.PerformClick()
                      Assert.True(Dicho)
+                     Assert.DoesNotContain(Vistos, Function(v) v.StartsWith("Fallo"))
                      Assert.Contains(Vistos, Function(v) v.StartsWith("Pregunta: ¿Seguro? ¿Tienes " & Operacion.ValorTantoJugador & " punto"))
                      ' The player is mano, so a tie is the player's.
                      Dim Gana = Operacion.ValorTantoJugador >= Operacion.ValorTantoCompu
@@ -583,6 +620,39 @@ Public Class TrucoTecTests
                      Assert.Equal("Ana", Operacion.QuienCantoFlor)
                      JugarRonda(F)
                      Assert.True(Val(F.TexJugador.Text) >= 3 Or Val(F.TexComputadora.Text) >= 4, F.TexJugador.Text & F.TexComputadora.Text)
+                     ' The computer's flor, answered "con flor juego" and wanted: over the cleared
+                     ' call the typed question is refused, and a number not confirmed is asked again.
+                     Dim Abierta, SigueAbierta As Boolean, Seguro As Integer
+                     F.MenuConfirmarTantoFlor.PerformClick()
+                     PorTipo("Pregunta") = Sub(d)
+                                               If CType(d, Pregunta).EqtMensaje.Text.StartsWith("¿Seguro?") Then Seguro += 1
+                                               Disparar(If(Seguro = 1, CType(d, Pregunta).BtnNo, CType(d, Pregunta).BtnSi), "OnClick", EventArgs.Empty)
+                                           End Sub
+                     PorTipo("Flores") = Sub(d)
+                                             Dim Dialogo = CType(d, Flores)
+                                             Disparar(If(Operacion.CantoFlor = "Florcita", Dialogo.BtnAnda, Dialogo.BtnJuego), "OnClick", EventArgs.Empty)
+                                             If d.Visible And Dialogo.EqtFlor.Text = "" And d.Height = 293 Then
+                                                 Abierta = True
+                                                 Dialogo.TexCanto.Text = "¿qué cantaste?"
+                                                 Disparar(Dialogo.TexCanto, "OnKeyPress", New KeyPressEventArgs(Chr(13)))
+                                                 Disparar(Dialogo.BtnNumeroTanto20, "OnClick", EventArgs.Empty)
+                                                 SigueAbierta = d.Visible
+                                                 Disparar(Dialogo.BtnNumeroTanto20, "OnClick", EventArgs.Empty)
+                                             ElseIf d.Visible Then
+                                                 Disparar(Dialogo.BtnAchico, "OnClick", EventArgs.Empty)
+                                             End If
+                                         End Sub
+                     For Intento = 1 To 3000
+                         NuevoJuego(F, 2, F.MenuComienzoJugador)
+                         If Enumerable.Range(4, 3).Select(Function(n) Operacion.PaloCartasTanto(Operacion.CartasRepartidas(n))).Distinct.Count = 1 Then Disparar(F.BtnRealEnvido, "OnClick", EventArgs.Empty)
+                         If Abierta Then Exit For
+                     Next
+                     F.MenuConfirmarTantoFlor.PerformClick()
+                     Assert.True(Abierta)
+                     Assert.DoesNotContain(Vistos, Function(v) v.StartsWith("Fallo"))
+                     Assert.True(SigueAbierta)
+                     Assert.Equal(2, Seguro)
+                     Assert.Contains(Operacion.QuienGanoFlor, {"Ana", "Computadora"})
                  End Sub)
     End Sub
 
