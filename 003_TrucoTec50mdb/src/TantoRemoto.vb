@@ -160,6 +160,11 @@ Friend Class TantoRemoto
         End If
     End Sub
 	
+    Private Sub TantoRemoto_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        ' Resets the height so the number row is hidden again for the next call, as in Tanto.
+        Me.Height = 203
+    End Sub
+	
     Private Sub BtnQuiero_Click(sender As System.Object, e As System.EventArgs) Handles BtnQuiero.Click
         ' The accepted bet is recorded before deciding who declares.
         SubQueCantoTanto()
