@@ -58,6 +58,10 @@ Public Module Interfaz
             End If
             Ancla.BeginInvoke(Sub()
                                   Try
+                                      ' A dialog that the program opens on top, as the sponsor window every three
+                                      ' minutes, is answered first: meanwhile Mono keeps this one disabled, and
+                                      ' closed under it, its ShowDialog would never return.
+                                      Esperar(Function() Dialogo.Enabled, 60)
                                       Respuesta(Dialogo)
                                   Catch ex As Exception
                                       Vistos.Add("Fallo: " & ex.Message)

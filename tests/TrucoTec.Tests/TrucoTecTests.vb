@@ -694,7 +694,7 @@ Public Class TrucoTecTests
     ''' plays the first card it may. Returns the final score as "own-other".
     ''' </summary>
     Private Shared Function JugarPartidoRemoto(ByVal F As TrucoTec) As String
-        Dim Final As String = Nothing, Respuesta As Integer, Ronda As Integer, Mano As Integer = -1, Llamado As Boolean
+        Dim Final As String = Nothing, Respuesta As Integer, Ronda As Integer, Mano As Integer = -1, Llamado, Listo As Boolean
         Dim Boton = Sub(d As Form, Nombre As String) Disparar(d.Controls.Find(Nombre, True)(0), "OnClick", EventArgs.Empty)
         ' The true tanto: 20 and the two best cards of one suit, or else the best card.
         Dim Tanto = Function() Enumerable.Range(1, 3).Select(Function(n) Operacion.CartasRepartidas(n)).GroupBy(Function(c) Operacion.PaloCartasTanto(c)).Max(Function(g) If(g.Count > 1, 20 + g.Select(Function(c) CInt(Operacion.ValoresCartasTanto(c))).OrderByDescending(Function(v) v).Take(2).Sum, g.Max(Function(c) CInt(Operacion.ValoresCartasTanto(c)))))
@@ -732,7 +732,11 @@ Public Class TrucoTecTests
                 Mano = Operacion.CartasRepartidas(1) : Ronda += 1 : Llamado = False
             End If
             Dim Cartas = Enumerable.Range(1, 3).Select(Function(n) F.BtnCarta(CShort(n))).Where(Function(b) b.Enabled And b.Visible).ToList
-            If Cartas.Count = 0 Then Continue Do
+            ' As a person would, it acts only on cards still enabled at its next look: the other
+            ' side may still be closing the window that ended its round.
+            Dim Antes = Listo : Listo = Cartas.Count > 0
+            If Not (Listo And Antes) Then Continue Do
+            Listo = False
             If Not Llamado Then
                 Llamado = True
                 Dim Canto = {If(F.BtnFlor.Enabled And Enumerable.Range(1, 3).Select(Function(n) Operacion.PaloCartasTanto(Operacion.CartasRepartidas(n))).Distinct.Count = 1, F.BtnFlor, F.BtnEnvido), F.BtnTruco, F.BtnMazo, F.BtnTruco}(Ronda Mod 4)
